@@ -1,0 +1,67 @@
+Public Class Form1
+    Private Property ThemeSel As Boolean
+    Private Property FMSel As Boolean
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        'Theme Opening
+        OpenTheme.InitialDirectory = "C:\"
+        OpenTheme.Title = "Select your theme"
+        OpenTheme.Filter = "Sony Calvalin Theme File|*.thm"
+        Dim TheOpened As Integer = OpenTheme.ShowDialog()
+        If TheOpened = Windows.Forms.DialogResult.OK Then
+            ThemeSel = True
+        End If
+        ThemeL.Text = OpenTheme.FileName
+
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        'Flash Menu Opening
+        OpenFM.InitialDirectory = "C:\"
+        OpenFM.Title = "Select your flash menu"
+        OpenFM.Filter = "SWF Menu file|*.swf"
+        Dim TheOpened As Integer = OpenFM.ShowDialog()
+        If TheOpened = Windows.Forms.DialogResult.OK Then
+            FMSel = True
+        End If
+
+        FlashML.Text = OpenFM.FileName
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        'Joining Stuff
+        If ThemeSel = True And FMSel = True Then
+
+
+            Dim FM As String
+            Dim t As String
+            Dim tname() As String
+
+            Dim wsh = CreateObject("WScript.Shell")
+            tname = Split(ThemeL.Text, "\")
+            Dim theme As String = tname(UBound(tname))
+            Dim final() As String
+            final = Split(FlashML.Text, "\")
+            FM = final(UBound(final))
+            My.Computer.FileSystem.CopyFile(ThemeL.Text, "temp\temp.tar", True)
+            ' Window style 0 hides the console, and the last argument waits for 7za to exit, so
+            ' Theme.xml exists before it is read.
+            wsh.Run("7za.exe e temp\temp.tar Theme.xml -otemp -y", 0, 1)
+            t = My.Computer.FileSystem.ReadAllText("temp\Theme.xml")
+            ' Every closing tag gets the entry. If the tag is missing, the text is written back
+            ' unchanged. Only the file name is used, e.g. "C:\menus\m.swf" gives Source='m.swf'.
+            t = Replace(t, "</Sony_Calvalin_theme>", "<Desktop_style Source='" & FM & "' Type='File'/>" & vbNewLine & "</Sony_Calvalin_theme>")
+            My.Computer.FileSystem.WriteAllText("temp\Theme.xml", t, False)
+            wsh.Run("7za.exe u temp\temp.tar Theme.xml", 0, 1)
+            ' This overwrites the chosen theme, so the join is done in place.
+            My.Computer.FileSystem.CopyFile("temp\temp.tar", ThemeL.Text, True)
+            My.Computer.FileSystem.DeleteDirectory("temp", FileIO.DeleteDirectoryOption.DeleteAllContents)
+            CurrentText.Text = FM & " has been joined to " & theme
+            ' Both files must be picked again before the next join.
+            ThemeSel = False
+            FMSel = False
+            ThemeL.Text = "C:\"
+            FlashML.Text = "C:\"
+        End If
+    End Sub
+End Class
