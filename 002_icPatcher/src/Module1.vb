@@ -177,7 +177,7 @@ Module Module1
     ''' "1A2B3C".
     ''' </summary>
     Function GetOffset(ByVal filepath As String) As String
-        Dim temp1 As String = filepath.Substring(filepath.LastIndexOf("\") + 1)
+        Dim temp1 As String = filepath.Substring(filepath.LastIndexOfAny("\/".ToCharArray) + 1)
         Dim temp2 As String = temp1.Substring(0, temp1.Length - 4)
         Return temp2
     End Function
