@@ -80,6 +80,7 @@ Partial Class Form1
         Me.EditLabel1.Name = "EditLabel1"
         Me.EditLabel1.Size = New System.Drawing.Size(152, 20)
         Me.EditLabel1.TabIndex = 5
+        Me.EditLabel1.Text = "Button text"
         '
         'ShowCode
         '

@@ -68,7 +68,6 @@ Public Class Form1
             ShowCode.Text = ShowCode.Text + nLine + "<item_icon>" + nLine + "<LEFT str=""" + TextBox1.Text + """ />" + " (image)" + nLine + "</item_icon>"
         End If
 
-        ShowCode.Text = ShowCode.Text + nLine + "</MenuItem>"
         ShowCode.Text = ShowCode.Text + nLine + "<item_help />" + nLine + "<item_action>" + nLine + "<ACTION type=""Internal"" str=""" + editlabel2.Text + """ />*" + nLine + "</item_action>" + nLine + "</MenuItem>"
 
     End Sub

@@ -1,0 +1,70 @@
+''' <summary>
+''' Answers the modal windows that a job opens, as a user would: each step acts on the next
+''' window that comes up (a message box, a file or folder dialog, a form of the program).
+''' </summary>
+Friend Module Ui
+    Private ReadOnly Steps As New Queue(Of Action(Of Form))
+    Private ReadOnly Seen As New HashSet(Of Form)
+    Private WithEvents Ticker As New Timer With {.Interval = 50}
+
+    ''' <summary>Queues the steps for the windows that the next call opens.</summary>
+    Sub Answer(ParamArray handlers() As Action(Of Form))
+        Steps.Clear()
+        For Each h In handlers
+            Steps.Enqueue(h)
+        Next
+        For Each f As Form In Application.OpenForms
+            Seen.Add(f)
+        Next
+        Ticker.Start()
+    End Sub
+
+    Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
+        If Steps.Count = 0 Then Ticker.Stop() : Return
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.Modal AndAlso f.Visible AndAlso Seen.Add(f) Then
+                Steps.Dequeue()(f)
+                Return
+            End If
+        Next
+    End Sub
+
+    ''' <summary>All steps were taken: a window the test waited for came up.</summary>
+    Function Done() As Boolean
+        Return Steps.Count = 0
+    End Function
+
+    ''' <summary>Clicks the button with this caption.</summary>
+    Function Press(caption As String) As Action(Of Form)
+        Return Sub(f) All(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = caption AndAlso b.Visible).PerformClick()
+    End Function
+
+    ''' <summary>Types a path into a file dialog and confirms it.</summary>
+    Function PickFile(path As String) As Action(Of Form)
+        Return Sub(f)
+                   All(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   All(f).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Hands the window to the test and closes it after.</summary>
+    Function Look(act As Action(Of Form)) As Action(Of Form)
+        Return Sub(f)
+                   act(f)
+                   f.Close()
+               End Sub
+    End Function
+
+    ''' <summary>The text of a message box (Mono draws it, no label holds it).</summary>
+    Function Message(f As Form) As String
+        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+    End Function
+
+    Function All(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(All(k)))
+    End Function
+
+    Function TempDir() As String
+        Return Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "vbt" & Guid.NewGuid().ToString("N"))).FullName
+    End Function
+End Module
