@@ -141,7 +141,7 @@ Public Class Form1
         Return ""
     End Function
     ''' <summary>
-    ''' Each character becomes 2 hex digits. Unicode adds a "00" high byte after it, and ending zero
+    ''' Each character becomes 2 hex digits. Unicode adds its high byte after it, and ending zero
     ''' adds a terminator of matching width. "Hi" with both on gives "480069000000".
     ''' </summary>
     Public Function TextToHex(text As String) As String
@@ -149,17 +149,18 @@ Public Class Form1
         Dim tmphext As String = ""
         'Convert the text to hex
         For i = 1 To Len(text)
-            If Len(Hex(Asc(GetChar(text, i)))) = 1 Then
+            Dim code As Integer = If(cbxUnicode.Checked, AscW(GetChar(text, i)), Asc(GetChar(text, i)))
+            If Len(Hex(code Mod 256)) = 1 Then
                 tmphext = tmphext & "0"
-            ElseIf Len(Hex(Asc(GetChar(text, i)))) < 2 Then
+            ElseIf Len(Hex(code Mod 256)) < 2 Then
                 MsgBox("Unallowed char!")
                 Return tmphext
             End If
 
-            tmphext = tmphext & Hex(Asc(GetChar(text, i)))
+            tmphext = tmphext & Hex(code Mod 256)
 
             If cbxUnicode.Checked = True Then
-                tmphext = tmphext & "00"
+                tmphext = tmphext & Hex(code \ 256).PadLeft(2, "0"c)
             End If
         Next i
 
