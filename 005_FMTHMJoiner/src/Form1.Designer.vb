@@ -152,6 +152,7 @@ Partial Class Form1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.WindowText
         Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1
         Me.ClientSize = New System.Drawing.Size(786, 110)
         Me.Controls.Add(Me.CurrentText)
         Me.Controls.Add(Me.Button3)

@@ -38,10 +38,10 @@ Public Class Form1
             Dim tname() As String
 
             Dim wsh = CreateObject("WScript.Shell")
-            tname = Split(ThemeL.Text, "\")
+            tname = Split(ThemeL.Text.Replace("/", "\"), "\")
             Dim theme As String = tname(UBound(tname))
             Dim final() As String
-            final = Split(FlashML.Text, "\")
+            final = Split(FlashML.Text.Replace("/", "\"), "\")
             FM = final(UBound(final))
             My.Computer.FileSystem.CopyFile(ThemeL.Text, "temp\temp.tar", True)
             ' Window style 0 hides the console, and the last argument waits for 7za to exit, so
@@ -52,7 +52,7 @@ Public Class Form1
             ' unchanged. Only the file name is used, e.g. "C:\menus\m.swf" gives Source='m.swf'.
             t = Replace(t, "</Sony_Calvalin_theme>", "<Desktop_style Source='" & FM & "' Type='File'/>" & vbNewLine & "</Sony_Calvalin_theme>")
             My.Computer.FileSystem.WriteAllText("temp\Theme.xml", t, False)
-            wsh.Run("7za.exe u temp\temp.tar Theme.xml", 0, 1)
+            wsh.Run("7za.exe u temp\temp.tar temp\.\Theme.xml", 0, 1)
             ' This overwrites the chosen theme, so the join is done in place.
             My.Computer.FileSystem.CopyFile("temp\temp.tar", ThemeL.Text, True)
             My.Computer.FileSystem.DeleteDirectory("temp", FileIO.DeleteDirectoryOption.DeleteAllContents)
