@@ -126,9 +126,9 @@ namespace CXC_Patcher
 					string path = "";
 
 					filename = finfo.Name;
-					// Only the folder is stored, without a trailing '\\'. Edit and Patch add the
-					// separator back.
-					path = finfo.FullName.Substring(0, finfo.FullName.LastIndexOf('\\'));
+					// Only the folder is stored, without a trailing separator. Edit and Patch add
+					// it back.
+					path = finfo.FullName.Substring(0, finfo.FullName.LastIndexOfAny(new char[] {'\\', '/'}));
 					long lsize = finfo.Length;
 					size = lsize.ToString();
 
@@ -157,15 +157,14 @@ namespace CXC_Patcher
 			{
 				foreach (ListViewItem lvi in lvVKPList.SelectedItems)
 				{
-					FileEditorForm ed = new FileEditorForm(lvi.SubItems[2].Text + '\\' + lvi.SubItems[0].Text);
+					FileEditorForm ed = new FileEditorForm(lvi.SubItems[2].Text + Path.DirectorySeparatorChar + lvi.SubItems[0].Text);
 					ed.ShowDialog();
 				}
 			}
 		}
 		private void bVKP_Clear_Click(object sender, EventArgs e)
 		{
-			foreach (ListViewItem lvi in lvVKPList.Items)
-				lvVKPList.Items.Remove(lvi);
+			lvVKPList.Items.Clear();
 		}
 
 		private void bCXCInput_Click(object sender, EventArgs e)
@@ -270,7 +269,7 @@ namespace CXC_Patcher
 					i++;
 					// The full path is rebuilt from the Path and Name columns that bVKP_Add_Click
 					// fills in.
-					string sPath = item.SubItems[2].Text + "\\" + item.SubItems[0].Text;
+					string sPath = item.SubItems[2].Text + Path.DirectorySeparatorChar + item.SubItems[0].Text;
 
 					if (File.Exists(sPath))
 					{

@@ -10,20 +10,33 @@ Friend Module Ui
     ''' <summary>Queues the steps for the windows that the next call opens.</summary>
     Sub Answer(ParamArray handlers() As Action(Of Form))
         Steps.Clear()
+        Stray.Clear()
         For Each h In handlers
             Steps.Enqueue(h)
         Next
+        Seen.Clear()
         For Each f As Form In Application.OpenForms
-            Seen.Add(f)
+            If f.Visible Then Seen.Add(f)
         Next
+        Ticker.Stop() ' a timer ticks on the thread that starts it: this test's
         Ticker.Start()
     End Sub
 
+    ''' <summary>The titles of the windows that came up unasked.</summary>
+    ReadOnly Stray As New List(Of String)
+
+    ' A window that no step waits for is closed, so that a test fails instead of hanging.
+    ' Dialogs are shown again by the same form, so a hidden one counts as new next time.
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
-        If Steps.Count = 0 Then Ticker.Stop() : Return
+        Seen.RemoveWhere(Function(f) Not f.Visible)
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Modal AndAlso f.Visible AndAlso Seen.Add(f) Then
-                Steps.Dequeue()(f)
+                If Steps.Count > 0 Then
+                    Steps.Dequeue()(f)
+                Else
+                    Stray.Add(f.Text)
+                    f.Close()
+                End If
                 Return
             End If
         Next
