@@ -31,7 +31,7 @@ Public Class SelectDevice
         device(10) = "Sony Calvalin W980"
         device(11) = "Sony Calvalin W995"
 
-        Do Until i >= 2
+        Do Until device(i) Is Nothing
             ComboBox1.Items.Add(device(i))
             i = i + 1
         Loop

@@ -77,6 +77,16 @@ Friend Module Ui
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(All(k)))
     End Function
 
+    ''' <summary>Keeps the window's messages flowing until the condition holds (10 s at most).</summary>
+    Function WaitFor(condition As Func(Of Boolean)) As Boolean
+        Dim until = Date.Now.AddSeconds(10)
+        While Not condition() AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Return condition()
+    End Function
+
     Function TempDir() As String
         Return Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "vbt" & Guid.NewGuid().ToString("N"))).FullName
     End Function
