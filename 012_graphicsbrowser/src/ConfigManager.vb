@@ -64,7 +64,7 @@ Public Class ConfigManager
                 Select Case xNode.Name
                     Case Is = "graphic"
                         With xNode
-                            Dim strName, strPath, strDesc, strCRC As String
+                            Dim strName As String = "", strPath As String = "", strDesc As String = "", strCRC As String = ""
                             Dim i As Integer
                             ' Attributes are matched by name in any order, and unknown ones are
                             ' ignored.
@@ -345,7 +345,7 @@ Public Class ConfigManager
         Else
             ' When no matching key exists, a new element with both key and value is appended to
             ' the current section.
-            Dim xEl As XmlElement = Document.CreateElement("add")
+            Dim xEl As XmlElement = Document.CreateElement("set")
             xEl.SetAttribute("key", KeyName)
             xEl.SetAttribute("value", Value)
             Section.AppendChild(xEl)

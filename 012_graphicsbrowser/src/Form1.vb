@@ -32,7 +32,7 @@ Public Class Form1
                 SSlblPath.Text = lastpath
                 ' path2 is the catalogue's folder with a trailing backslash; image file names are
                 ' appended to it directly everywhere else.
-                path2 = GetAllButLastNode(lastpath) & "\"
+                path2 = GetAllButLastNode(lastpath) & IO.Path.DirectorySeparatorChar
                 configF = New ConfigManager(lastpath)
                 configF.Open("graphics")
 
@@ -235,7 +235,7 @@ Public Class Form1
         Dim dresult As DialogResult = ODialog.ShowDialog
 
         If dresult = Windows.Forms.DialogResult.OK Then
-            path2 = GetAllButLastNode(ODialog.FileName) & "\"
+            path2 = GetAllButLastNode(ODialog.FileName) & IO.Path.DirectorySeparatorChar
             configF = New ConfigManager(ODialog.FileName)
             configF.Open("graphics")
 
@@ -569,7 +569,7 @@ Public Class Form1
     Public Function GetAllButLastNode(Line As String)
         Dim i As Int16
 
-        i = Line.LastIndexOf("\")
+        i = Line.LastIndexOfAny("\/".ToCharArray)
         If CInt(i) = -1 Then Return Line
         Return Line.Substring(0, CInt(i))
     End Function

@@ -50,7 +50,7 @@ Public Class xLists
     ''' <summary>
     ''' Unlike the xList methods, a bad index here throws ArgumentOutOfRangeException.
     ''' </summary>
-    Default Public ReadOnly Property xList(ByVal Index As Integer) As xList
+    Default Public ReadOnly Property Item(ByVal Index As Integer) As xList
         Get
             Return CType(List.Item(Index), xList)
         End Get

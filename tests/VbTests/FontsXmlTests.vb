@@ -1,4 +1,4 @@
-Imports System.Xml.Linq
+
 Imports Sony_Calvalin_FONTS.xml_Creator
 
 Public Class FontsXmlTests

@@ -1,4 +1,4 @@
-Imports System.Xml.Linq
+
 Imports SE_Menu_Hook_Generator
 
 Public Class MenuHookTests
