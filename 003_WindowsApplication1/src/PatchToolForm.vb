@@ -70,10 +70,7 @@ Public Class PatchToolForm
                 t1.Text = t1.Text.Replace(":" & vbTab, "")
             End If
         End If
-        ' SVC to SWI is gated by CheckBox19, the box on the library tab that also decides
-        ' whether a reversed address is copied. Ticking or clearing it there changes this step
-        ' too.
-        If CheckBox19.Checked = True Then
+        If CheckBox25.Checked = True Then
             If t1.Text.Contains("SVC") Then
                 Me.t1.Text = t1.Text.Replace("SVC", "SWI")
             End If
@@ -107,10 +104,7 @@ Public Class PatchToolForm
             If t1.Text.Contains("ANDS") Then
                 Me.t1.Text = t1.Text.Replace("ANDS", "AND")
             End If
-            ' Every step from here to the end of this block sits inside the CheckBox4 test.
-            ' With CheckBox4 unchecked, the # removal, unicode, align, NOP, MOVLS, LSRS, ASRS,
-            ' SUBS, MULS, ORRS, SBCS and DCD/DCB steps are all skipped, whatever their own
-            ' boxes say.
+        End If
             If CheckBox5.Checked = True Then
                 If t1.Text.Contains("#") Then
                     Me.t1.Text = t1.Text.Replace("#", "")
@@ -196,17 +190,25 @@ Public Class PatchToolForm
                 End If
             End If
             If CheckBox21.Checked = True Then
-                ' CheckBox21 governs both this DCD rename and the DCB rename below.
                 If t1.Text.Contains("DCD") Then
                     Me.t1.Text = t1.Text.Replace("DCD", "dw")
                 End If
             End If
-            If CheckBox21.Checked = True Then
+            If CheckBox22.Checked = True Then
                 If t1.Text.Contains("DCB") Then
                     Me.t1.Text = t1.Text.Replace("DCB", "db")
                 End If
             End If
-        End If
+            If CheckBox14.Checked = True Then
+                If t1.Text.Contains("NEGS") Then
+                    Me.t1.Text = t1.Text.Replace("NEGS", "NEG")
+                End If
+            End If
+            If CheckBox17.Checked = True Then
+                If t1.Text.Contains("ADCS") Then
+                    Me.t1.Text = t1.Text.Replace("ADCS", "ADC")
+                End If
+            End If
 
     End Sub
 
@@ -406,25 +408,25 @@ Public Class PatchToolForm
             ' With CheckBox18 on, the second digit of d, which becomes the first byte of the
             ' output, is raised from an even value to the next odd one: "12345678" gives
             ' "79563412". Odd digits are left as they are, so the first digit is never
-            ' changed. Matching is case-sensitive, so only lowercase a, c and e are raised.
+            ' changed. A, C and E are raised in either case, keeping it.
             ' All checks test the same d, so at most one of them matches.
             Dim nibble As String = Strings.Mid(d, 2, 1)
-            If nibble = "a" Then
+            If nibble.ToLower = "a" Then
                 g = Strings.Mid(d, 1, 1)
-                adres2.Text = g + "b" + c + b + a
+                adres2.Text = g + Chr(Asc(nibble) + 1) + c + b + a
             End If
             'c
             nibble = Strings.Mid(d, 2, 1)
-            If nibble = "c" Then
+            If nibble.ToLower = "c" Then
                 g = Strings.Mid(d, 1, 1)
-                Dim f As String = "d"
+                Dim f As String = Chr(Asc(nibble) + 1)
                 adres2.Text = g + f + c + b + a
             End If
             'e
             nibble = Strings.Mid(d, 2, 1)
-            If nibble = "e" Then
+            If nibble.ToLower = "e" Then
                 g = Strings.Mid(d, 1, 1)
-                Dim f As String = "f"
+                Dim f As String = Chr(Asc(nibble) + 1)
                 adres2.Text = g + f + c + b + a
             End If
             'A
@@ -478,8 +480,7 @@ Public Class PatchToolForm
         Dim lib_bottom, lib_top As String
         Dim ofd1 As OpenFileDialog = New OpenFileDialog
         ' Built from libbox when the file is opened, so editing libbox later does not change
-        ' text already loaded. No line break is added after the second include, so the file's
-        ' first line is joined to it.
+        ' text already loaded.
         lib_top = "include""" & libbox.Text & """"
         lib_bottom = "include ""x.inc"""
         ofd1.Title = "Otwórz"
@@ -492,7 +493,7 @@ Public Class PatchToolForm
         On Error Resume Next
         sw1 = New StreamReader(ofd1.FileName)
         On Error Resume Next
-        t1.Text = lib_top & vbCrLf & lib_bottom & sw1.ReadToEnd()
+        t1.Text = lib_top & vbCrLf & lib_bottom & vbCrLf & sw1.ReadToEnd()
     End Sub
 
     Private Sub ZapiszToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZapiszToolStripMenuItem.Click
@@ -620,22 +621,22 @@ Public Class PatchToolForm
             Dim g As String
 
             Dim nibble As String = Strings.Mid(d, 2, 1)
-            If nibble = "a" Then
+            If nibble.ToLower = "a" Then
                 g = Strings.Mid(d, 1, 1)
-                adres2.Text = g + "b" + c + b + a
+                adres2.Text = g + Chr(Asc(nibble) + 1) + c + b + a
             End If
             'c
             nibble = Strings.Mid(d, 2, 1)
-            If nibble = "c" Then
+            If nibble.ToLower = "c" Then
                 g = Strings.Mid(d, 1, 1)
-                Dim f As String = "d"
+                Dim f As String = Chr(Asc(nibble) + 1)
                 adres2.Text = g + f + c + b + a
             End If
             'e
             nibble = Strings.Mid(d, 2, 1)
-            If nibble = "e" Then
+            If nibble.ToLower = "e" Then
                 g = Strings.Mid(d, 1, 1)
-                Dim f As String = "f"
+                Dim f As String = Chr(Asc(nibble) + 1)
                 adres2.Text = g + f + c + b + a
             End If
             'A
@@ -1018,7 +1019,7 @@ Public Class PatchToolForm
             Dim sw1 As System.IO.StreamReader
             sw1 = New StreamReader(tmp1)
             On Error Resume Next
-            t1.Text = lib_top & vbCrLf & lib_bottom & sw1.ReadToEnd()
+            t1.Text = lib_top & vbCrLf & lib_bottom & vbCrLf & sw1.ReadToEnd()
         Next
     End Sub
     ''' <summary>
