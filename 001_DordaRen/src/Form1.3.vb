@@ -10,10 +10,6 @@ Partial Public Class Form1
 #Region "Variable Definitions"
 
 #Region "Winmo Model Variables"
-    Dim DB2020models,
-        DB3150models,
-        DB3210models,
-        PNX5230models As String
 #End Region
 #End Region
 #Region "Winmo Write Code"

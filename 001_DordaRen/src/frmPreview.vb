@@ -74,7 +74,11 @@ Public Class frmPreview
     ''' The text is rebuilt from Form1's fields, not from the box's own content, so any edit here is
     ''' replaced.
     ''' </summary>
+    Dim rebuilding As Boolean
     Private Sub RichTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged
+        ' Setting the text below raises this event again; that inner call does nothing.
+        If rebuilding Then Return
+        rebuilding = True
         ' The revision field decides which template is used; both branches clear the box first so
         ' that a stale header never remains.
         If Form1.RevisionN.Text <> "" Then
@@ -109,7 +113,7 @@ Public Class frmPreview
         Else
             Button3.Enabled = True
         End If
-
+        rebuilding = False
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

@@ -1,0 +1,182 @@
+Imports DordaRen
+
+' Behind the licence form: the tests start Form1 and its side windows directly, through the
+' default instances, as the forms reach one another that way.
+Public Class DordaRenTests
+    Private Shared ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
+    Private Shared ReadOnly Settings As String = IO.Path.Combine(Dir, "settings.ini")
+
+    Private Shared ReadOnly Property Forms As Object
+        Get
+            Return Global.DordaRen.My.MyProject.Forms
+        End Get
+    End Property
+
+    ' settings.ini with no list server to reach and the list sorted; a C510 list of three lines.
+    Private Shared Function Open() As Form1
+        File.WriteAllText(Settings, "http://127.0.0.1:9/cdalists/" & vbCrLf & "autoupdate=false" & vbCrLf & "sortbycda=true" & vbCrLf & "detectmodelbyimei=false" & vbCrLf & "autosearch=false" & vbCrLf & "comport=COM9")
+        Directory.CreateDirectory(IO.Path.Combine(Dir, "cdalists"))
+        File.WriteAllLines(IO.Path.Combine(Dir, "cdalists", "C510.txt"), {"1201-0083 R7B ADRIATIC", "1200-1234 R1A NORDIC", "bad"})
+        Dim f As Form1 = Forms.Form1
+        f.Show()
+        Return f
+    End Function
+
+    Private Shared Sub Done()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Assembly Is GetType(Form1).Assembly Then f.Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Sub PickingAModelFillsRegionsAndLanguages()
+        Try
+            Dim f = Open()
+            f.PictureBox1.Image = Nothing
+            f.ComboBox1.SelectedItem = "K850"
+            Assert.NotNull(f.PictureBox1.Image)
+            Assert.True(f.ComboBox2.Items.Count > 0)
+            Assert.True(Global.DordaRen.My.MyProject.Forms.frmLang.ListBox1.Items.Count > 0)
+            Assert.Contains("Model selected: K850", f.logoutput)
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub ListLoadsSortedAndAPickFillsTheFields()
+        Try
+            Dim f = Open()
+            Assert.Equal({"1200-1234 R1A NORDIC", "1201-0083 R7B ADRIATIC", "bad"}, f.ListBox1.Items.Cast(Of String)())
+            f.ListBox1.SelectedIndex = 1
+            Assert.Equal({"1201", "0083", "R7B", "ADRIATIC"}, {f.CDA1.Text, f.CDA2.Text, f.Label3.Text & f.RevisionN.Text & f.Label9.Text, f.ComboBox2.Text})
+            f.Button2.PerformClick()
+            f.TextBox1.Text = "nordic"
+            Assert.Equal({"1200-1234 R1A NORDIC"}, f.ListBox2.Items.Cast(Of String)())
+            Assert.Equal(Color.SpringGreen, f.TextBox1.BackColor)
+            f.ListBox2.SelectedIndex = 0
+            Assert.Equal({"1200", "1234", "NORDIC"}, {f.CDA1.Text, f.CDA2.Text, f.ComboBox2.Text})
+            f.TextBox1.Text = "zzz"
+            Assert.Equal(Color.Red, f.TextBox1.BackColor)
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub EditorSavesOrCancelsTheList()
+        Try
+            Dim f = Open()
+            f.Button5.PerformClick()
+            f.Button6.PerformClick()
+            Assert.StartsWith("1201-0083 R7B ADRIATIC", f.CDAEditor.Text)
+            f.CDAEditor.Text = "1300-0001 R2C RUSSIA"
+            f.Button9.PerformClick()
+            Assert.Equal("1300-0001 R2C RUSSIA", File.ReadAllText(IO.Path.Combine(Dir, "cdalists", "C510.txt")))
+            Assert.Equal({"1300-0001 R2C RUSSIA"}, f.ListBox1.Items.Cast(Of String)())
+            f.Button6.PerformClick()
+            f.CDAEditor.Text = "lost"
+            f.Button10.PerformClick()
+            Assert.Equal("1300-0001 R2C RUSSIA", File.ReadAllText(IO.Path.Combine(Dir, "cdalists", "C510.txt")))
+            Assert.True(f.ComboBox1.Enabled)
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub SettingsShowTheFileAndSaveItInItsFormat()
+        Try
+            Dim f = Open()
+            Ui.Answer(Sub(w)
+                          Dim s = DirectCast(w, frmsettings)
+                          Assert.Equal("http://127.0.0.1:9/cdalists/", s.txtURL.Text)
+                          Assert.True(s.chkSortByCDA.Checked)
+                          Assert.False(s.chkAutoSearch.Checked)
+                          Assert.Equal("COM9", s.txtComPort.Text)
+                          s.chkAutoSearch.Checked = True
+                          s.txtScanWait.Text = "300"
+                          s.btnSave.PerformClick()
+                      End Sub)
+            f.Button12.PerformClick()
+            Assert.True(Ui.Done())
+            Assert.Equal({"http://127.0.0.1:9/cdalists/", "autoupdate=false", "sortbycda=true", "detectmodelbyimei=false", "autosearch=true", "scanwait=300"}, File.ReadAllLines(Settings))
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub LogWindowSavesCopiesAndClears()
+        Try
+            Dim f = Open()
+            f.Button15.PerformClick()
+            Dim log As frmLog = Forms.frmLog
+            Assert.Contains("Model selected: C510", log.RichTextBox1.Text)
+            Dim path = IO.Path.Combine(Ui.TempDir(), "session.txt")
+            Ui.Answer(Ui.PickFile(path))
+            log.Button1.PerformClick()
+            Assert.Equal(log.RichTextBox1.Text, File.ReadAllText(path))
+            log.Button3.PerformClick()
+            Assert.Equal("Log copied", f.lblStatus.Text)
+            Ui.Answer(Ui.Press("No"))
+            log.Button4.PerformClick()
+            Assert.Contains("Model selected: C510", f.logoutput)
+            Ui.Answer(Ui.Press("Yes"))
+            log.Button4.PerformClick()
+            Assert.DoesNotContain("Model selected", f.logoutput)
+            Assert.Contains("~Log cleared", log.RichTextBox1.Text)
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub LanguageSearchSetsTheRegion()
+        Try
+            Dim f = Open()
+            f.Button17.PerformClick()
+            Dim lang As frmLang = Forms.frmLang
+            lang.TextBox1.Text = "nordic"
+            Assert.True(lang.ListBox2.Items.Count > 0)
+            Assert.Equal(Color.SpringGreen, lang.TextBox1.BackColor)
+            lang.ListBox2.SelectedIndex = 0
+            Assert.Equal("NORDIC", f.ComboBox2.Text)
+            lang.TextBox1.Text = "no such language"
+            Assert.Equal(Color.Red, lang.TextBox1.BackColor)
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub PreviewShowsTheXmlOfTheFields()
+        Try
+            Dim f = Open()
+            f.ListBox1.SelectedIndex = 1
+            f.Button16.PerformClick()
+            Dim preview As frmPreview = Forms.frmPreview
+            Assert.Contains("<cda-number>1201-0083</cda-number>", preview.RichTextBox1.Text)
+            Assert.Contains("<cda-revision>R7B</cda-revision>", preview.RichTextBox1.Text)
+            f.CDA2.Text = "0099"
+            preview.RichTextBox1.Text = ""
+            Assert.Contains("<cda-number>1201-0099</cda-number>", preview.RichTextBox1.Text)
+            preview.Button3.PerformClick()
+            Assert.Equal("Preview copied", f.lblStatus.Text)
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub ListLineWithTooFewFieldsIsLoggedInvalid()
+        Try
+            Dim f = Open()
+            Dim list As frmList = Forms.frmList
+            list.Show()
+            Assert.Contains("Error: CDA List invalid", f.logoutput)
+        Finally
+            Done()
+        End Try
+    End Sub
+End Class
