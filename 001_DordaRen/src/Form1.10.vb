@@ -162,4 +162,57 @@ Partial Public Class Form1
         frmChat.Show(Me)
         Focus()
     End Sub
+
+#Region "Buttons and region"
+    ''' <summary>
+    ''' True while a pick from the CDA list fills the fields, so that the region it sets last does
+    ''' not replace the picked number and revision with the region's own.
+    ''' </summary>
+    Dim picking As Boolean
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If DB3150models.Contains(ComboBox1.Text) Or DB3210models.Contains(ComboBox1.Text) Then
+            WriteCode()
+        Else
+            WriteCodeOther()
+        End If
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        CDA1.Text = ""
+        CDA2.Text = ""
+        CDAOther.Text = ""
+        RevisionN.Text = ""
+        ComboBox2.Text = ""
+        lblStatus.Text = "Awaiting command..."
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        If DB3150models.Contains(ComboBox1.Text) Or DB3210models.Contains(ComboBox1.Text) Then
+            WriteCodeSaveAs()
+        Else
+            WriteCodeOtherSaveAs()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The region fills the CDA number and revision, by the model's family as ComboBox1's handler
+    ''' branches.
+    ''' </summary>
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
+        If picking Then Return
+        If DB3150models.Contains(ComboBox1.Text) Or DB3210models.Contains(ComboBox1.Text) Then
+            RegionCode()
+        ElseIf DB2020models.Contains(ComboBox1.Text) Or PNX5230models.Contains(ComboBox1.Text) Then
+            RegionCodeOlderModels()
+        End If
+    End Sub
+
+    Private Sub ComboBox2_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles ComboBox2.KeyDown
+        If e.Control And e.KeyCode = Keys.A Then
+            ComboBox2.SelectionStart = 0
+            ComboBox2.SelectionLength = Len(ComboBox2.Text)
+        End If
+    End Sub
+#End Region
 End Class

@@ -225,10 +225,9 @@ Partial Public Class Form1
                     Dim sw As StreamWriter
                     sw = New StreamWriter(result, False)
                     With sw
-                        ' Unlike WriteCode, the revision here is always wrapped in a literal R and
-                        ' A and does not depend on Label3 or Label9.
+                        ' The revision is a literal R, RevisionN and its letter from Label9.
                         .Write("<?xml version=""1.0"" encoding=""utf-8""?>" & vbNewLine & "<customization>" & vbNewLine & "  <info>" & vbNewLine & "    <cda-number>" & CDA1.Text & "-" & CDA2.Text & "</cda-number>" & vbNewLine & _
-                               "    <cda-revision>R" & RevisionN.Text & "A" & "</cda-revision>" & vbNewLine & _
+                               "    <cda-revision>R" & RevisionN.Text & Label9.Text & "</cda-revision>" & vbNewLine & _
                                "    <created-by>dortanex</created-by>" & vbNewLine & "  </info>" & vbNewLine & "</customization>")
                     End With
                     sw.Close()
@@ -238,7 +237,7 @@ Partial Public Class Form1
                     sw = New StreamWriter(result & ".xml", False)
                     With sw
                         .Write("<?xml version=""1.0"" encoding=""utf-8""?>" & vbNewLine & "<customization>" & vbNewLine & "  <info>" & vbNewLine & "    <cda-number>" & CDA1.Text & "-" & CDA2.Text & "</cda-number>" & vbNewLine & _
-                               "    <cda-revision>R" & RevisionN.Text & "A" & "</cda-revision>" & vbNewLine & _
+                               "    <cda-revision>R" & RevisionN.Text & Label9.Text & "</cda-revision>" & vbNewLine & _
                                "    <created-by>dortanex</created-by>" & vbNewLine & "  </info>" & vbNewLine & "</customization>")
                     End With
                     sw.Close()
@@ -305,7 +304,7 @@ Partial Public Class Form1
                     Dim sw As StreamWriter
                     sw = New StreamWriter(result, False)
                     sw.Write("<?xml version=""1.0"" encoding=""utf-8""?>" & vbNewLine & "<customization>" & vbNewLine & "  <info>" & vbNewLine & "    <cda-number>" & CDAOther.Text & "</cda-number>" & vbNewLine & _
-                               "    <cda-revision>R" & RevisionN.Text & "A" & "</cda-revision>" & vbNewLine & _
+                               "    <cda-revision>R" & RevisionN.Text & Label9.Text & "</cda-revision>" & vbNewLine & _
                                "    <created-by>dortanex</created-by>" & vbNewLine & "  </info>" & vbNewLine & "</customization>")
                     sw.Close()
                     sw = Nothing
@@ -313,7 +312,7 @@ Partial Public Class Form1
                     Dim sw As StreamWriter
                     sw = New StreamWriter(result & ".xml", False)
                     sw.Write("<?xml version=""1.0"" encoding=""utf-8""?>" & vbNewLine & "<customization>" & vbNewLine & "  <info>" & vbNewLine & "    <cda-number>" & CDAOther.Text & "</cda-number>" & vbNewLine & _
-                               "    <cda-revision>R" & RevisionN.Text & "A" & "</cda-revision>" & vbNewLine & _
+                               "    <cda-revision>R" & RevisionN.Text & Label9.Text & "</cda-revision>" & vbNewLine & _
                                "    <created-by>dortanex</created-by>" & vbNewLine & "  </info>" & vbNewLine & "</customization>")
                     sw.Close()
                     sw = Nothing

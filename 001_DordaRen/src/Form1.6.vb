@@ -40,7 +40,7 @@ Partial Public Class Form1
             ' any shorter name that is its prefix.
             If frmLang.ListBox1.SelectedItem.ToString.StartsWith("AMERICA_2") Then ComboBox2.Text = ("AMERICA_2")
             If frmLang.ListBox1.SelectedItem.ToString.StartsWith("ANZ") Then ComboBox2.Text = ("ANZ")
-            If frmLang.ListBox1.SelectedItem.ToString.StartsWith("APAC") Then ComboBox2.Text = ("APAC")
+            If frmLang.ListBox1.SelectedItem.ToString.StartsWith("APAC") AndAlso Not frmLang.ListBox1.SelectedItem.ToString.StartsWith("APAC-ANZ") Then ComboBox2.Text = ("APAC")
             If frmLang.ListBox1.SelectedItem.ToString.StartsWith("BALTIC") Then ComboBox2.Text = ("BALTIC")
             If frmLang.ListBox1.SelectedItem.ToString.StartsWith("C_ASIA") Then ComboBox2.Text = ("C_ASIA")
             If frmLang.ListBox1.SelectedItem.ToString.StartsWith("CENT_EUROPE") Then ComboBox2.Text = ("CENT_EUROPE")

@@ -8,6 +8,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListBox1.SelectedIndexChanged
+        picking = True
 
         ' The listed models and "Other" fill the single CDAOther number field. Any other selection
         ' expects a number of the form "first-second" and fills CDA1 and CDA2 instead.
@@ -246,7 +247,7 @@ Partial Public Class Form1
             End Try
 
         End If
-
+        picking = False
     End Sub
 
 End Class

@@ -7,6 +7,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
         Dim i As Integer
+        picking = True
         ' These models, and "Other", use a single package number in CDAOther. Every other model
         ' uses a hyphenated pair, split into CDA1 and CDA2.
         If ComboBox1.Text = "Other" Or ComboBox1.Text = "D750" Or ComboBox1.Text = "J300" Or ComboBox1.Text = "K300" Or ComboBox1.Text = "K310" Or ComboBox1.Text = "K320" Or ComboBox1.Text = "K500" Or ComboBox1.Text = "K510" Or ComboBox1.Text = "K530" Or ComboBox1.Text = "K550" Or ComboBox1.Text = "K610" Or ComboBox1.Text = "K618" Or ComboBox1.Text = "K700" Or ComboBox1.Text = "K750" Or ComboBox1.Text = "K770" Or ComboBox1.Text = "K790" Or ComboBox1.Text = "K800" Or ComboBox1.Text = "K810" Or ComboBox1.Text = "S500" Or ComboBox1.Text = "S700" Or ComboBox1.Text = "T650" Or ComboBox1.Text = "V630" Or ComboBox1.Text = "W200" Or ComboBox1.Text = "W300" Or ComboBox1.Text = "W350" Or ComboBox1.Text = "W380" Or ComboBox1.Text = "W550" Or ComboBox1.Text = "W580" Or ComboBox1.Text = "W600" Or ComboBox1.Text = "W610" Or ComboBox1.Text = "W660" Or ComboBox1.Text = "W700" Or ComboBox1.Text = "W710" Or ComboBox1.Text = "W800" Or ComboBox1.Text = "W810" Or ComboBox1.Text = "W830" Or ComboBox1.Text = "W850" Or ComboBox1.Text = "W880" Or ComboBox1.Text = "Z310" Or ComboBox1.Text = "Z520" Or ComboBox1.Text = "Z525" Or ComboBox1.Text = "Z530" Or ComboBox1.Text = "Z550" Or ComboBox1.Text = "Z555" Or ComboBox1.Text = "Z610" Or ComboBox1.Text = "Z710" Or ComboBox1.Text = "F305" Or ComboBox1.Text = "S302" Or ComboBox1.Text = "S312" Or ComboBox1.Text = "W205" Or ComboBox1.Text = "W302" Or ComboBox1.Text = "W395" Then
@@ -193,7 +194,7 @@ Partial Public Class Form1
                 ComboBox2.Text = ""
             End Try
         End If
-
+        picking = False
     End Sub
 #Region "Edit cancel buttons"
     ''' <summary>

@@ -176,7 +176,7 @@ Public Class frmLog
     Dim txtMatch4 As Match
 
     For Each txtMatch In keyWordsGreen.Matches(tmpRtf.Text)
-      tmpRtf.Select(txtMatch.Index - 3, txtMatch.Length)     'Select the text found.
+      tmpRtf.Select(txtMatch.Index, txtMatch.Length)     'Select the text found.
       tmpRtf.SelectionColor = Color.Lime
     Next
 

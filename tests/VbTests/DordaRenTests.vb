@@ -179,4 +179,86 @@ Public Class DordaRenTests
             Done()
         End Try
     End Sub
+
+    <Fact>
+    Sub CreateXmlWritesThePickedEntryBesideTheExe()
+        Try
+            Dim f = Open()
+            f.ListBox1.SelectedIndex = 1
+            Assert.Equal({"1201", "0083", "7", "B"}, {f.CDA1.Text, f.CDA2.Text, f.RevisionN.Text, f.Label9.Text})
+            f.Button1.PerformClick()
+            Dim xml = File.ReadAllText(IO.Path.Combine(Dir, "customize_upgrade.xml"))
+            Assert.Contains("<cda-number>1201-0083</cda-number>", xml)
+            Assert.Contains("<cda-revision>R7B</cda-revision>", xml)
+            f.RevisionN.Text = ""
+            f.Button1.PerformClick()
+            Assert.DoesNotContain("cda-revision", File.ReadAllText(IO.Path.Combine(Dir, "customize_upgrade.xml")))
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub UploadSavesWhereTheUserPicksWithTheRevisionLetter()
+        Try
+            Dim f = Open()
+            f.ListBox1.SelectedIndex = 1
+            Dim path = IO.Path.Combine(Ui.TempDir(), "cda.xml")
+            Ui.Answer(Ui.PickFile(path))
+            f.Button4.PerformClick()
+            Assert.Contains("<cda-revision>R7B</cda-revision>", File.ReadAllText(path))
+            f.ComboBox1.SelectedItem = "K800"
+            f.CDAOther.Text = "CDA102568/15"
+            f.RevisionN.Text = "8"
+            f.Label9.Text = "C"
+            Dim other = IO.Path.Combine(Ui.TempDir(), "other.xml")
+            Ui.Answer(Ui.PickFile(other))
+            f.Button4.PerformClick()
+            Assert.Contains("<cda-number>CDA102568/15</cda-number>", File.ReadAllText(other))
+            Assert.Contains("<cda-revision>R8C</cda-revision>", File.ReadAllText(other))
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub ClearEmptiesTheCdaFields()
+        Try
+            Dim f = Open()
+            f.ListBox1.SelectedIndex = 1
+            f.Button3.PerformClick()
+            Assert.Equal("", f.CDA1.Text & f.CDA2.Text & f.CDAOther.Text & f.RevisionN.Text & f.ComboBox2.Text)
+            Assert.Equal("Awaiting command...", f.lblStatus.Text)
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub RegionFillsNumberAndRevisionByFamily()
+        Try
+            Dim f = Open()
+            f.ComboBox1.SelectedItem = "C702"
+            f.ComboBox2.Text = "ADRIATIC"
+            Assert.Equal({"1201", "0083", "6", ""}, {f.CDA1.Text, f.CDA2.Text, f.RevisionN.Text, f.CDAOther.Text})
+            f.ComboBox1.SelectedItem = "K800"
+            f.ComboBox2.Text = "AMERICA_1"
+            Assert.Equal({"CDA102568/15", "8", ""}, {f.CDAOther.Text, f.RevisionN.Text, f.CDA1.Text})
+        Finally
+            Done()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub CtrlASelectsTheRegion()
+        Try
+            Dim f = Open()
+            f.ComboBox2.Text = "NORDIC"
+            f.ComboBox2.Select(0, 0)
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ComboBox2, {New KeyEventArgs(Keys.Control Or Keys.A)})
+            Assert.Equal(6, f.ComboBox2.SelectionLength)
+        Finally
+            Done()
+        End Try
+    End Sub
 End Class
