@@ -13,8 +13,8 @@ Public Class DordaRenTests
     End Property
 
     ' settings.ini with no list server to reach and the list sorted; a C510 list of three lines.
-    Private Shared Function Open() As Form1
-        File.WriteAllText(Settings, "http://127.0.0.1:9/cdalists/" & vbCrLf & "autoupdate=false" & vbCrLf & "sortbycda=true" & vbCrLf & "detectmodelbyimei=false" & vbCrLf & "autosearch=false" & vbCrLf & "comport=COM9")
+    Private Shared Function Open(Optional url As String = "http://127.0.0.1:9/cdalists/", Optional autoupdate As String = "false") As Form1
+        File.WriteAllText(Settings, url & vbCrLf & "autoupdate=" & autoupdate & vbCrLf & "sortbycda=true" & vbCrLf & "detectmodelbyimei=false" & vbCrLf & "autosearch=false" & vbCrLf & "comport=COM9")
         Directory.CreateDirectory(IO.Path.Combine(Dir, "cdalists"))
         File.WriteAllLines(IO.Path.Combine(Dir, "cdalists", "C510.txt"), {"1201-0083 R7B ADRIATIC", "1200-1234 R1A NORDIC", "bad"})
         Dim f As Form1 = Forms.Form1
@@ -259,6 +259,87 @@ Public Class DordaRenTests
             Assert.Equal(6, f.ComboBox2.SelectionLength)
         Finally
             Done()
+        End Try
+    End Sub
+
+    ' Python's own static file server on a free port of this machine, as the README starts it.
+    Private Shared Function Serve(folder As String, ByRef port As Integer) As Process
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim server = Process.Start(New ProcessStartInfo("python3", "-m http.server " & port & " --bind 127.0.0.1 --directory """ & folder & """") With {.UseShellExecute = False})
+        For attempt = 1 To 100
+            Try
+                Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
+                End Using
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return server
+    End Function
+
+    Private Shared ReadOnly ListHost As String = IO.Path.GetFullPath(IO.Path.Combine(Dir, "..", "..", "..", "..", "..", "stubs", "cdahost"))
+
+    <Fact>
+    Sub UpdateFetchesTheModelsListOrFailsKeepingIt()
+        Dim port As Integer
+        Dim server = Serve(ListHost, port)
+        Dim emptyHost = Ui.TempDir()
+        Directory.CreateDirectory(IO.Path.Combine(emptyHost, "cdalists"))
+        File.WriteAllText(IO.Path.Combine(emptyHost, "cdalists", "C510.txt"), "")
+        Dim emptyPort As Integer
+        Dim emptyServer = Serve(emptyHost, emptyPort)
+        Try
+            Dim f = Open("http://127.0.0.1:" & port & "/cdalists/")
+            f.Button5.PerformClick()
+            f.Button7.PerformClick()
+            Dim served = File.ReadAllText(IO.Path.Combine(ListHost, "cdalists", "C510.txt"))
+            Assert.Equal(served, File.ReadAllText(IO.Path.Combine(Dir, "cdalists", "C510.txt")))
+            Assert.Equal({"1200-1234 R1A NORDIC", "1201-0083 R7B ADRIATIC", "1201-0095 R6A AMERICA"}, f.ListBox1.Items.Cast(Of String)())
+            Assert.Equal("List Updated!", f.lblStatus.Text)
+            Done()
+            f = Open("http://127.0.0.1:" & emptyPort & "/cdalists/")
+            f.Button5.PerformClick()
+            Dim said As String = Nothing
+            Ui.Answer(Ui.Look(Sub(m) said = Ui.Message(m)))
+            f.Button7.PerformClick()
+            Assert.Equal("The cda list recieved is empty", said)
+            Assert.Equal("Update failed", f.lblStatus.Text)
+            Assert.StartsWith("1201-0083 R7B ADRIATIC", File.ReadAllText(IO.Path.Combine(Dir, "cdalists", "C510.txt")))
+            Done()
+            f = Open()
+            f.Button5.PerformClick()
+            f.Button7.PerformClick()
+            Assert.Equal("Update failed", f.lblStatus.Text)
+            Assert.Equal(3, f.ListBox1.Items.Count)
+        Finally
+            Done()
+            server.Kill()
+            emptyServer.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub ListsNamedInUpdatelistsAreUpdatedAtStart()
+        Dim port As Integer
+        Dim server = Serve(ListHost, port)
+        Try
+            File.WriteAllLines(IO.Path.Combine(Dir, "updatelists.ini"), {"C510", "K850"})
+            File.Delete(IO.Path.Combine(Dir, "cdalists", "K850.txt"))
+            Dim f = Open("http://127.0.0.1:" & port & "/cdalists/", "true")
+            Assert.True(Ui.WaitFor(Function() f.ComboBox1.Enabled))
+            For Each model In {"C510", "K850"}
+                Assert.Equal(File.ReadAllText(IO.Path.Combine(ListHost, "cdalists", model & ".txt")), File.ReadAllText(IO.Path.Combine(Dir, "cdalists", model & ".txt")))
+                Assert.Contains("Updating " & model & ".txt", f.logoutput)
+            Next
+            Assert.DoesNotContain("Updating K800.txt", f.logoutput)
+        Finally
+            Done()
+            server.Kill()
+            File.WriteAllText(IO.Path.Combine(Dir, "updatelists.ini"), "All")
         End Try
     End Sub
 End Class
