@@ -13,8 +13,8 @@ Public Class DordaRenTests
     End Property
 
     ' settings.ini with no list server to reach and the list sorted; a C510 list of three lines.
-    Private Shared Function Open(Optional url As String = "http://127.0.0.1:9/cdalists/", Optional autoupdate As String = "false") As Form1
-        File.WriteAllText(Settings, url & vbCrLf & "autoupdate=" & autoupdate & vbCrLf & "sortbycda=true" & vbCrLf & "detectmodelbyimei=false" & vbCrLf & "autosearch=false" & vbCrLf & "comport=COM9")
+    Private Shared Function Open(Optional url As String = "http://127.0.0.1:9/cdalists/", Optional autoupdate As String = "false", Optional port As String = "COM9") As Form1
+        File.WriteAllText(Settings, url & vbCrLf & "autoupdate=" & autoupdate & vbCrLf & "sortbycda=true" & vbCrLf & "detectmodelbyimei=false" & vbCrLf & "autosearch=false" & vbCrLf & "comport=" & port)
         Directory.CreateDirectory(IO.Path.Combine(Dir, "cdalists"))
         File.WriteAllLines(IO.Path.Combine(Dir, "cdalists", "C510.txt"), {"1201-0083 R7B ADRIATIC", "1200-1234 R1A NORDIC", "bad"})
         Dim f As Form1 = Forms.Form1
@@ -340,6 +340,40 @@ Public Class DordaRenTests
             Done()
             server.Kill()
             File.WriteAllText(IO.Path.Combine(Dir, "updatelists.ini"), "All")
+        End Try
+    End Sub
+
+    <Fact>
+    Sub IdentifyReadsThePhoneOnTheSerialPort()
+        Dim phone = Process.Start(New ProcessStartInfo("python3", """" & IO.Path.Combine(ListHost, "..", "phone", "fakephone.py") & """ --link COM9 --model C510 --firmware R1HA035 --imei 351234567890123 --langs en,ru") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = Environment.CurrentDirectory})
+        phone.StandardOutput.ReadLine()
+        Try
+            Dim f = Open()
+            f.ComboBox1.SelectedItem = "K850"
+            f.Button13.PerformClick()
+            Assert.True(Ui.WaitFor(Function() f.lblStatus.Text = "Phone found"))
+            Assert.Equal("C510", f.ComboBox1.Text)
+            Assert.Equal("RUSSIA", f.ComboBox2.Text)
+            For Each line In {"Using port: COM9", "Device Name: Sony Calvalin C510", "Firmware: R1HA035", "IMEI: 35123456xxxxxxx", "Languages: English, Russian"}
+                Assert.Contains(line, f.logoutput)
+            Next
+        Finally
+            Done()
+            phone.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub StopEndsASearchThatFindsNoPhone()
+        Try
+            Dim f = Open(port:="COM7")
+            f.Button13.PerformClick()
+            Threading.Thread.Sleep(300)
+            f.Button14.PerformClick()
+            Assert.True(Ui.WaitFor(Function() f.lblStatus.Text = "Stopped"))
+            Assert.Contains("~Aborted", f.logoutput)
+        Finally
+            Done()
         End Try
     End Sub
 End Class
