@@ -26,19 +26,15 @@ static class Ui
                 if (f.Modal && f.Visible && seen.Add(f))
                 {
                     if (steps.Count > 0) steps.Dequeue()(f);
-                    else { Stray.Add(f.Text); f.Close(); }
+                    else f.Close();
                     return;
                 }
         };
     }
 
-    /// <summary>The titles of the windows that came up unasked.</summary>
-    public static readonly List<string> Stray = new List<string>();
-
     public static void Answer(params Action<Form>[] handlers)
     {
         steps.Clear();
-        Stray.Clear();
         foreach (var h in handlers) steps.Enqueue(h);
         seen.Clear();
         foreach (Form f in Application.OpenForms) if (f.Visible) seen.Add(f);

@@ -255,7 +255,7 @@ Public Class DordaRenTests
             Dim f = Open()
             f.ComboBox2.Text = "NORDIC"
             f.ComboBox2.Select(0, 0)
-            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ComboBox2, {New KeyEventArgs(Keys.Control Or Keys.A)})
+            Ui.Raise(f.ComboBox2, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.A))
             Assert.Equal(6, f.ComboBox2.SelectionLength)
         Finally
             Done()

@@ -38,7 +38,7 @@ Public Class PatchToolTests
         Assert.Equal(expected, f.t1.Text)
         f.t1.Text = "B 0x10"
         Dim data As New DataObject(DataFormats.FileDrop, New String() {IO.Path.Combine(dir, "a.asm")})
-        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.t1, {New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)})
+        Ui.Raise(f.t1, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
         Assert.Equal(expected, f.t1.Text)
         Ui.Answer(Ui.PickFile(IO.Path.Combine(dir, "b.asm")))
         f.ZapiszToolStripMenuItem.PerformClick()

@@ -10,7 +10,6 @@ Friend Module Ui
     ''' <summary>Queues the steps for the windows that the next call opens.</summary>
     Sub Answer(ParamArray handlers() As Action(Of Form))
         Steps.Clear()
-        Stray.Clear()
         For Each h In handlers
             Steps.Enqueue(h)
         Next
@@ -22,9 +21,6 @@ Friend Module Ui
         Ticker.Start()
     End Sub
 
-    ''' <summary>The titles of the windows that came up unasked.</summary>
-    ReadOnly Stray As New List(Of String)
-
     ' A window that no step waits for is closed, so that a test fails instead of hanging.
     ' Dialogs are shown again by the same form, so a hidden one counts as new next time.
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
@@ -34,7 +30,6 @@ Friend Module Ui
                 If Steps.Count > 0 Then
                     Steps.Dequeue()(f)
                 Else
-                    Stray.Add(f.Text)
                     f.Close()
                 End If
                 Return
@@ -72,6 +67,11 @@ Friend Module Ui
     Function Message(f As Form) As String
         Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
     End Function
+
+    ''' <summary>Raises a control's event as Windows would, through its protected On... method.</summary>
+    Sub Raise(target As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
+    End Sub
 
     Function All(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(All(k)))
