@@ -52,7 +52,7 @@ Public Class Form1
             ' unchanged. Only the file name is used, e.g. "C:\menus\m.swf" gives Source='m.swf'.
             t = Replace(t, "</Sony_Calvalin_theme>", "<Desktop_style Source='" & FM & "' Type='File'/>" & vbNewLine & "</Sony_Calvalin_theme>")
             My.Computer.FileSystem.WriteAllText("temp\Theme.xml", t, False)
-            wsh.Run("7za.exe u temp\temp.tar temp\.\Theme.xml", 0, 1)
+            wsh.Run("7za.exe u temp\temp.tar temp\.\Theme.xml """ & FlashML.Text & """", 0, 1)
             ' This overwrites the chosen theme, so the join is done in place.
             My.Computer.FileSystem.CopyFile("temp\temp.tar", ThemeL.Text, True)
             My.Computer.FileSystem.DeleteDirectory("temp", FileIO.DeleteDirectoryOption.DeleteAllContents)

@@ -14,19 +14,23 @@ Public Class FMTHMJoinerTests
         File.WriteAllText(IO.Path.Combine(dir, "bg.png"), "png")
         Assert.Equal(0, Tar(dir, "Theme.xml", "bg.png"))
         File.Delete(IO.Path.Combine(dir, "Theme.xml"))
-        File.WriteAllText(IO.Path.Combine(dir, "menu.swf"), "swf")
+        Dim menus = IO.Directory.CreateDirectory(IO.Path.Combine(dir, "my menus")).FullName
+        Dim swf = New Byte() {70, 87, 83, 8, 0, 255, 13, 10}
+        File.WriteAllBytes(IO.Path.Combine(menus, "menu.swf"), swf)
         Dim f As New Form1()
         f.Show()
         Ui.Answer(Ui.PickFile(IO.Path.Combine(dir, "theme.thm")))
         f.Button1.PerformClick()
-        Ui.Answer(Ui.PickFile(IO.Path.Combine(dir, "menu.swf")))
+        Ui.Answer(Ui.PickFile(IO.Path.Combine(menus, "menu.swf")))
         f.Button2.PerformClick()
         f.Button3.PerformClick()
         Assert.Equal("menu.swf has been joined to theme.thm", f.CurrentText.Text)
-        Dim p = Process.Start(New ProcessStartInfo("tar", "xf theme.thm") With {.WorkingDirectory = dir, .UseShellExecute = False})
+        Dim out = IO.Directory.CreateDirectory(IO.Path.Combine(dir, "out")).FullName
+        Dim p = Process.Start(New ProcessStartInfo("tar", "xf ../theme.thm") With {.WorkingDirectory = out, .UseShellExecute = False})
         p.WaitForExit()
-        Assert.Contains("<Desktop_style Source='menu.swf' Type='File'/>" & vbNewLine & "</Sony_Calvalin_theme>", File.ReadAllText(IO.Path.Combine(dir, "Theme.xml")))
-        Assert.True(File.Exists(IO.Path.Combine(dir, "bg.png")))
+        Assert.Contains("<Desktop_style Source='menu.swf' Type='File'/>" & vbNewLine & "</Sony_Calvalin_theme>", File.ReadAllText(IO.Path.Combine(out, "Theme.xml")))
+        Assert.Equal("png", File.ReadAllText(IO.Path.Combine(out, "bg.png")))
+        Assert.Equal(swf, File.ReadAllBytes(IO.Path.Combine(out, "menu.swf")))
         f.Close()
     End Sub
 
