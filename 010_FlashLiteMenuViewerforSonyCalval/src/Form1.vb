@@ -186,8 +186,8 @@ Public Class Form1
     End Sub
 
     Private Sub SonyCalvalinW810ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SonyCalvalinW810ToolStripMenuItem.Click
-        AxShockwaveFlash1.Height = 320
-        AxShockwaveFlash1.Width = 240
+        AxShockwaveFlash1.Height = 220
+        AxShockwaveFlash1.Width = 176
         PictureBox.BackgroundImage = My.Resources.W810
         Label1.Text = "You have currently selected the Sony Calvalin W810" + vbNewLine + vbNewLine + "Screen resolution: 176 x 220 pixels" + vbNewLine + "Flash Lite version: 1.1"
     End Sub

@@ -30,6 +30,8 @@ Public Class SelectDevice
         device(9) = "Sony Calvalin W902"
         device(10) = "Sony Calvalin W980"
         device(11) = "Sony Calvalin W995"
+        device(12) = "Sony Calvalin W910"
+        device(13) = "Sony Calvalin K850"
 
         Do Until device(i) Is Nothing
             ComboBox1.Items.Add(device(i))

@@ -47,7 +47,7 @@ Public Class FlashLiteViewerTests
         Dim before = f.PictureBox.BackgroundImage
         f.AxShockwaveFlash1.Size = New Size(1, 1)
         f.SonyCalvalinW810ToolStripMenuItem.PerformClick()
-        Assert.Equal(New Size(240, 320), f.AxShockwaveFlash1.Size)
+        Assert.Equal(New Size(176, 220), f.AxShockwaveFlash1.Size)
         Assert.NotSame(before, f.PictureBox.BackgroundImage)
         Assert.StartsWith("You have currently selected the Sony Calvalin W810", f.Label1.Text)
         f.Close()
@@ -59,12 +59,12 @@ Public Class FlashLiteViewerTests
         Try
             Dim s As New SelectDevice()
             s.Show()
-            Assert.Equal(12, s.ComboBox1.Items.Count)
-            s.ComboBox1.SelectedItem = "Sony Calvalin W995"
+            Assert.Equal(14, s.ComboBox1.Items.Count)
+            s.ComboBox1.SelectedItem = "Sony Calvalin K850"
             s.Button1.PerformClick()
-            Assert.Equal("11", File.ReadAllText(DeviceFile))
+            Assert.Equal("14", File.ReadAllText(DeviceFile))
             Dim f = Open()
-            Assert.StartsWith("You have currently selected the Sony Calvalin W995", f.Label1.Text)
+            Assert.StartsWith("You have currently selected the Sony Calvalin K850", f.Label1.Text)
             f.Close()
         Finally
             File.Delete(DeviceFile)
