@@ -30,7 +30,7 @@ Public Class Form1
             ' A remembered catalogue that no longer exists is ignored and the tree stays empty.
             If System.IO.File.Exists(lastpath) = True Then
                 SSlblPath.Text = lastpath
-                ' path2 is the catalogue's folder with a trailing backslash; image file names are
+                ' path2 is the catalogue's folder with a trailing separator; image file names are
                 ' appended to it directly everywhere else.
                 path2 = GetAllButLastNode(lastpath) & IO.Path.DirectorySeparatorChar
                 configF = New ConfigManager(lastpath)
@@ -246,6 +246,7 @@ Public Class Form1
             configS.Save()
 
             Call Load_List()
+            TView.Nodes.Clear()
             Call Fill_TView(False)
         End If
     End Sub
@@ -563,8 +564,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Returns the text before the last backslash, or the whole string if there is none:
-    ''' "C:\fw\list.xml" gives "C:\fw". Callers add the trailing "\" themselves.
+    ''' Returns the text before the last "\" or "/", or the whole string if there is none:
+    ''' "C:\fw\list.xml" gives "C:\fw". Callers add the trailing separator themselves.
     ''' </summary>
     Public Function GetAllButLastNode(Line As String)
         Dim i As Int16

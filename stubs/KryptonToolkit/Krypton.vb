@@ -26,7 +26,6 @@ Namespace ComponentFactory.Krypton.Toolkit
     ''' <summary>A SplitContainer whose two sides are KryptonSplitterPanels.</summary>
     Public Class KryptonSplitContainer
         Inherits SplitContainer
-        Implements ISupportInitialize
 
         Public Shadows ReadOnly Property Panel1 As New KryptonSplitterPanel With {.Dock = DockStyle.Fill}
         Public Shadows ReadOnly Property Panel2 As New KryptonSplitterPanel With {.Dock = DockStyle.Fill}
@@ -35,12 +34,6 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Sub New()
             MyBase.Panel1.Controls.Add(Panel1)
             MyBase.Panel2.Controls.Add(Panel2)
-        End Sub
-
-        Private Sub BeginInitSplit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Private Sub EndInitSplit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

@@ -69,6 +69,11 @@ Public Class GraphicsBrowserTests
                        g.Show()
                        Assert.Equal(list, g.SSlblPath.Text)
                        Assert.Equal(2, Leaves(g.TView.Nodes).Count)
+                       Dim second = IO.Path.Combine(Ui.TempDir(), "list.xml")
+                       File.WriteAllText(second, "<graphics><graphic name=""F001.png"" path=""clock"" crc=""0""/></graphics>")
+                       Ui.Answer(Ui.PickFile(second))
+                       g.butOpenFolder.PerformClick()
+                       Assert.Equal({"clock" & sep & "F001.png"}, Leaves(g.TView.Nodes))
                        g.Close()
                    End Sub)
     End Sub
