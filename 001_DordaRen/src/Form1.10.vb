@@ -203,7 +203,7 @@ Partial Public Class Form1
         If picking Then Return
         If DB3150models.Contains(ComboBox1.Text) Or DB3210models.Contains(ComboBox1.Text) Then
             RegionCode()
-        ElseIf DB2020models.Contains(ComboBox1.Text) Or PNX5230models.Contains(ComboBox1.Text) Then
+        ElseIf DB2020models.Contains(ComboBox1.Text) Or PNX5230models.Contains(ComboBox1.Text) Or Othermodels.Contains(ComboBox1.Text) Then
             RegionCodeOlderModels()
         End If
     End Sub

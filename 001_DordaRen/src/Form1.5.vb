@@ -139,8 +139,8 @@ Partial Public Class Form1
             ProgressBar1.Value = 100
         Else
             ' The revision is built from Label3, RevisionN and Label9 in that order. If the labels
-            ' read R and A, revision 8 becomes R8A, which matches the literal form used by the
-            ' Save As variants.
+            ' read R and A, revision 8 becomes R8A; the Save As variants write a literal R before
+            ' RevisionN and Label9.
             My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\customize_upgrade.xml", "<?xml version=""1.0"" encoding=""utf-8""?>" & vbNewLine & "<customization>" & vbNewLine & "  <info>" & vbNewLine & "    <cda-number>" & CDA1.Text & "-" & CDA2.Text & "</cda-number>" & vbNewLine & "    <cda-revision>" & Label3.Text & RevisionN.Text & Label9.Text & "</cda-revision>" & vbNewLine & "    <created-by>dortanex</created-by>" & vbNewLine & "  </info>" & vbNewLine & "</customization>", False)
             lblStatus.Text = "Generated!"
             ProgressBar1.Value = 100
@@ -253,7 +253,7 @@ Partial Public Class Form1
     End Function
     ''' <summary>
     ''' Save As counterpart of WriteCodeOther: the number comes from CDAOther unchanged, and the
-    ''' revision is wrapped in a literal R and A.
+    ''' revision is a literal R, then RevisionN and Label9.
     ''' </summary>
     Public Function WriteCodeOtherSaveAs() As String
         If RevisionN.Text = "" Then

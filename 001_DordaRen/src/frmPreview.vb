@@ -70,11 +70,11 @@ Public Class frmPreview
         End If
     End Sub
 
+    Dim rebuilding As Boolean
     ''' <summary>
     ''' The text is rebuilt from Form1's fields, not from the box's own content, so any edit here is
     ''' replaced.
     ''' </summary>
-    Dim rebuilding As Boolean
     Private Sub RichTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox1.TextChanged
         ' Setting the text below raises this event again; that inner call does nothing.
         If rebuilding Then Return

@@ -10,8 +10,6 @@ Public Class XMLHTTP
 
     ''' <summary>The body of the last response.</summary>
     Public Property responseText As String
-    ''' <summary>The HTTP status of the last response.</summary>
-    Public Property status As Integer
 
     ''' <summary>Prepares a request; it is always made synchronously.</summary>
     Public Sub open(method As String, url As String, Optional async As Boolean = False)
@@ -41,7 +39,6 @@ Public Class XMLHTTP
             response = CType(ex.Response, Net.HttpWebResponse)
         End Try
         Using response
-            status = CInt(response.StatusCode)
             Using reader As New IO.StreamReader(response.GetResponseStream())
                 responseText = reader.ReadToEnd()
             End Using

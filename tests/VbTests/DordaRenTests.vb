@@ -244,6 +244,13 @@ Public Class DordaRenTests
             f.ComboBox1.SelectedItem = "K800"
             f.ComboBox2.Text = "AMERICA_1"
             Assert.Equal({"CDA102568/15", "8", ""}, {f.CDAOther.Text, f.RevisionN.Text, f.CDA1.Text})
+            f.ComboBox1.SelectedItem = "Other"
+            f.ComboBox2.Text = "EUROPE_3"
+            Assert.Equal({"CDA102568/12", "8"}, {f.CDAOther.Text, f.RevisionN.Text})
+            f.Button1.PerformClick()
+            Dim xml = File.ReadAllText(IO.Path.Combine(Dir, "customize_upgrade.xml"))
+            Assert.Contains("<cda-number>CDA102568/12</cda-number>", xml)
+            Assert.Contains("<cda-revision>R8A</cda-revision>", xml)
         Finally
             Done()
         End Try
