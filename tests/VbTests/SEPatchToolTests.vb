@@ -86,6 +86,14 @@ Public Class SEPatchToolTests
         f.txtFullOffset.Focus()
         f.txtFullOffset.Text = "40000000"
         Assert.Equal("Full offset shorter than main address!", f.lblDebug.Text)
+        f.txtBaseAddress.Focus()
+        f.txtBaseAddress.Text = "A0000000"
+        f.txtHexEditorOffset.Focus()
+        f.txtHexEditorOffset.Text = "1234"
+        Assert.Equal({"A0001234", "341200A0"}, {f.txtFullOffset.Text, f.txtFullOffsetBS.Text})
+        f.txtFullOffset.Focus()
+        f.txtFullOffset.Text = "123456789"
+        Assert.Equal("Full offset to long/short, can't reverse!", f.lblDebug.Text)
         f.Close()
     End Sub
 
