@@ -118,6 +118,7 @@ Public Class PatchToolTests
         f.t1.Text = "AB" & vbCrLf & "CD" & vbCrLf & "EF"
         f.PokażStatusToolStripMenuItem.PerformClick()
         Dim strip = f.Controls.OfType(Of StatusStrip)().Single()
+        Assert.InRange(f.Button1.Bottom, 0, f.TabPage1.ClientSize.Height)
         f.t1.Select(4, 2)
         f.PokażStatusToolStripMenuItem.PerformClick()
         Assert.Equal("2 znaków", strip.Items(1).Text)
