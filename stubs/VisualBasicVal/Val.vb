@@ -10,12 +10,10 @@ Module ConversionVal
     ''' </summary>
     Public Function Val(InputStr As String) As Double
         Dim text = If(InputStr, "").Replace(" ", "").Replace(vbTab, "")
-        Dim digits = text.Length - 3
-        If digits >= 1 AndAlso digits <= 16 AndAlso text.StartsWith("&H", StringComparison.OrdinalIgnoreCase) AndAlso text.EndsWith("&") Then
-            Dim value As ULong
-            If ULong.TryParse(text.Substring(2, digits), Globalization.NumberStyles.AllowHexSpecifier, Globalization.CultureInfo.InvariantCulture, value) Then
-                Return BitConverter.ToInt64(BitConverter.GetBytes(value), 0)
-            End If
+        Dim value As Long
+        If text.StartsWith("&H", StringComparison.OrdinalIgnoreCase) AndAlso text.EndsWith("&") AndAlso
+            Long.TryParse(text.Substring(2, text.Length - 3), Globalization.NumberStyles.AllowHexSpecifier, Globalization.CultureInfo.InvariantCulture, value) Then
+            Return value
         End If
         Return Microsoft.VisualBasic.Conversion.Val(InputStr)
     End Function
