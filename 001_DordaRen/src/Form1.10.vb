@@ -71,14 +71,18 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub RevisionN_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RevisionN.TextChanged
-        ' This handler writes only the forms that include a revision, so emptying RevisionN leaves
-        ' the preview blank even when the number fields are filled.
         frmPreview.RichTextBox1.Text = ""
         If DB3150models.Contains(ComboBox1.Text) Or DB3210models.Contains(ComboBox1.Text) Then
+            If CDA1.Text <> "" And CDA2.Text <> "" Then
+                frmPreview.RichTextBox1.Text = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" & ControlChars.NewLine & "<customization>" & ControlChars.NewLine & "  <info>" & ControlChars.NewLine & "    <cda-number>" & CDA1.Text & "-" & CDA2.Text & "</cda-number>" & ControlChars.NewLine & "    <created-by>dortanex</created-by>" & ControlChars.NewLine & "  </info>" & ControlChars.NewLine & "</customization>"
+            End If
             If CDA1.Text <> "" And CDA2.Text <> "" And RevisionN.Text <> "" Then
                 frmPreview.RichTextBox1.Text = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" & ControlChars.NewLine & "<customization>" & ControlChars.NewLine & "  <info>" & ControlChars.NewLine & "    <cda-number>" & CDA1.Text & "-" & CDA2.Text & "</cda-number>" & ControlChars.NewLine & "    <cda-revision>" & Label3.Text & RevisionN.Text & Label9.Text & "</cda-revision>" & ControlChars.NewLine & "    <created-by>dortanex</created-by>" & ControlChars.NewLine & "  </info>" & ControlChars.NewLine & "</customization>"
             End If
         Else
+            If CDAOther.Text <> "" Then
+                frmPreview.RichTextBox1.Text = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" & ControlChars.NewLine & "<customization>" & ControlChars.NewLine & "  <info>" & ControlChars.NewLine & "    <cda-number>" & CDAOther.Text & "</cda-number>" & ControlChars.NewLine & "    <created-by>dortanex</created-by>" & ControlChars.NewLine & "  </info>" & ControlChars.NewLine & "</customization>"
+            End If
             If CDAOther.Text <> "" And RevisionN.Text <> "" Then
                 frmPreview.RichTextBox1.Text = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" & ControlChars.NewLine & "<customization>" & ControlChars.NewLine & "  <info>" & ControlChars.NewLine & "    <cda-number>" & CDAOther.Text & "</cda-number>" & ControlChars.NewLine & "    <cda-revision>" & Label3.Text & RevisionN.Text & Label9.Text & "</cda-revision>" & ControlChars.NewLine & "    <created-by>dortanex</created-by>" & ControlChars.NewLine & "  </info>" & ControlChars.NewLine & "</customization>"
             End If

@@ -352,8 +352,8 @@ Partial Public Class Form1
                 doc.send()
                 Dim text As String = doc.responseText
                 ' VB treats Nothing and "" as equal here, so an empty response body is also
-                ' rejected, and the existing local file is kept.
-                If Not text = Nothing Then
+                ' rejected, as is an error status, and the existing local file is kept.
+                If doc.status = 200 And Not text = Nothing Then
                     My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\cdalists\" & ComboBox1.Text & ".txt", text, False)
                     log("List updated")
                     lblStatus.Text = "List Updated!"
@@ -436,8 +436,8 @@ Partial Public Class Form1
         Button2.Enabled = False
         Button13.Enabled = False
         Button12.Enabled = False
-        ' A missing or unreadable file is ignored, and the editor keeps whatever text it held
-        ' before.
+        ' A missing or unreadable file is ignored, and the editor is left empty.
+        CDAEditor.Text = ""
         Try
             Dim readed As String = My.Computer.FileSystem.ReadAllText(My.Application.Info.DirectoryPath & "\cdalists\" & ComboBox1.Text & ".txt")
             CDAEditor.Text = readed

@@ -162,6 +162,7 @@ Partial Public Class Form1
                             End If
                             status1 = "phonenotfoundcustom" 'Exit with error
                             issony = False 'Phone not found
+                            comPort.Close()
                         Catch ex As Exception
                             'Connection to specified port failed
                             status1 = "phonenotfoundcustom" 'Exit with error
@@ -527,8 +528,9 @@ Partial Public Class Form1
 
     'Cancel searching
     Private Sub Button14_Click(sender As System.Object, e As System.EventArgs) Handles Button14.Click
-        ' Controls are re-enabled at once, before the workers stop. A worker notices cancellation
-        ' only at its checks, so a running Sleep or a blocking HTTP request finishes first.
+        ' Controls are re-enabled at once, before the workers stop, all but Search, which the
+        ' workers' completion turns back on. A worker notices cancellation only at its checks, so a
+        ' running Sleep or a blocking HTTP request finishes first.
         Button14.Enabled = False
         ComboBox1.Enabled = True
         ComboBox2.Enabled = True
@@ -539,7 +541,7 @@ Partial Public Class Form1
         Button1.Enabled = True
         Button11.Enabled = True
         Button12.Enabled = True
-        Button13.Enabled = True
+        Button13.Enabled = False
         Button4.Enabled = True
         Button2.Enabled = True
         Button3.Enabled = True
@@ -602,8 +604,8 @@ Partial Public Class Form1
                             xmlhttp.send()
                             Dim sResponse As String = xmlhttp.responseText
                             ' In Visual Basic a string equals Nothing when it is empty, so an
-                            ' empty body is skipped rather than written.
-                            If sResponse <> Nothing Then
+                            ' empty body is skipped rather than written, as is an error status.
+                            If xmlhttp.status = 200 And sResponse <> Nothing Then
                                 ' Overwrites any existing list for the model.
                                 My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath + "\cdalists\" + (mline) + ".txt", sResponse, False)
                             Else
@@ -646,7 +648,7 @@ Partial Public Class Form1
                         xmlhttp.open("GET", URLCDALISTS + (mline) + ".txt", bAsync)
                         xmlhttp.send()
                         Dim sResponse As String = xmlhttp.responseText
-                        If sResponse <> Nothing Then
+                        If xmlhttp.status = 200 And sResponse <> Nothing Then
                             My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath + "\cdalists\" + (mline) + ".txt", sResponse, False)
                         Else
                             MsgBox("The cda list recieved for model """ + (mline) + """ is empty. This model will be skipped.", MsgBoxStyle.Information, "CDA list empty")

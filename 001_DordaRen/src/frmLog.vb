@@ -195,13 +195,14 @@ Public Class frmLog
       tmpRtf.SelectionColor = Color.Orange
     Next
 
-    Return (tmpRtf.Rtf)
+    MarkText = tmpRtf.Rtf
+    tmpRtf.Dispose()
   End Function
 
   Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
     RichTextBox1.SelectAll()
     ' Clipboard.SetText throws when the log is empty.
-    Clipboard.SetText(RichTextBox1.Text)
+    If RichTextBox1.Text <> "" Then Clipboard.SetText(RichTextBox1.Text)
     Form1.lblStatus.Text = "Log copied"
   End Sub
 

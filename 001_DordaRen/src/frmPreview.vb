@@ -20,6 +20,7 @@ Public Class frmPreview
             RichTextBox1.Select(tok.Index, tok.Length)
             RichTextBox1.SelectionColor = Color.Maroon
         Next
+        RichTextBox1.Select(cursorPos, 0)
         Return 1
     End Function
 

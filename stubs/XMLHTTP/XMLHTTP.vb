@@ -1,7 +1,7 @@
 ' Stand-in for the COM object Microsoft.XMLHTTP (there is no COM here): CreateObject finds this
 ' class by its ProgId. It makes the real request with .NET's own HTTP client and answers nothing
-' itself: responseText is the body the server sent, whatever its status; an unreachable server
-' throws from send.
+' itself: status and responseText are what the server sent; an unreachable server throws from
+' send.
 Imports System.Runtime.InteropServices
 
 <ProgId("Microsoft.XMLHTTP")>
@@ -10,6 +10,9 @@ Public Class XMLHTTP
 
     ''' <summary>The body of the last response.</summary>
     Public Property responseText As String
+
+    ''' <summary>The HTTP status code of the last response.</summary>
+    Public Property status As Integer
 
     ''' <summary>Prepares a request; it is always made synchronously.</summary>
     Public Sub open(method As String, url As String, Optional async As Boolean = False)
@@ -38,6 +41,7 @@ Public Class XMLHTTP
         Catch ex As Net.WebException When ex.Response IsNot Nothing
             response = CType(ex.Response, Net.HttpWebResponse)
         End Try
+        status = CInt(response.StatusCode)
         Using response
             Using reader As New IO.StreamReader(response.GetResponseStream())
                 responseText = reader.ReadToEnd()

@@ -119,6 +119,12 @@ Public Class DordaRenTests
             Assert.Equal(log.RichTextBox1.Text, File.ReadAllText(path))
             log.Button3.PerformClick()
             Assert.Equal("Log copied", f.lblStatus.Text)
+            Using box As New RichTextBox With {.Rtf = log.MarkText("Searching for phone...")}
+                box.Select(0, 1)
+                Assert.Equal(Color.Lime.ToArgb(), box.SelectionColor.ToArgb())
+            End Using
+            log.RichTextBox1.Text = ""
+            log.Button3.PerformClick()
             Ui.Answer(Ui.Press("No"))
             log.Button4.PerformClick()
             Assert.Contains("Model selected: C510", f.logoutput)
@@ -161,6 +167,9 @@ Public Class DordaRenTests
             f.CDA2.Text = "0099"
             preview.RichTextBox1.Text = ""
             Assert.Contains("<cda-number>1201-0099</cda-number>", preview.RichTextBox1.Text)
+            f.RevisionN.Text = ""
+            Assert.Contains("<cda-number>1201-0099</cda-number>", preview.RichTextBox1.Text)
+            Assert.DoesNotContain("<cda-revision>", preview.RichTextBox1.Text)
             preview.Button3.PerformClick()
             Assert.Equal("Preview copied", f.lblStatus.Text)
         Finally
@@ -316,6 +325,10 @@ Public Class DordaRenTests
             Assert.Equal("The cda list recieved is empty", said)
             Assert.Equal("Update failed", f.lblStatus.Text)
             Assert.StartsWith("1201-0083 R7B ADRIATIC", File.ReadAllText(IO.Path.Combine(Dir, "cdalists", "C510.txt")))
+            File.Delete(IO.Path.Combine(emptyHost, "cdalists", "C510.txt"))
+            f.Button7.PerformClick()
+            Assert.Equal("Update failed", f.lblStatus.Text)
+            Assert.StartsWith("1201-0083 R7B ADRIATIC", File.ReadAllText(IO.Path.Combine(Dir, "cdalists", "C510.txt")))
             Done()
             f = Open()
             f.Button5.PerformClick()
@@ -334,8 +347,9 @@ Public Class DordaRenTests
         Dim port As Integer
         Dim server = Serve(ListHost, port)
         Try
-            File.WriteAllLines(IO.Path.Combine(Dir, "updatelists.ini"), {"C510", "K850"})
+            File.WriteAllLines(IO.Path.Combine(Dir, "updatelists.ini"), {"C510", "K850", "W910"})
             File.Delete(IO.Path.Combine(Dir, "cdalists", "K850.txt"))
+            File.WriteAllText(IO.Path.Combine(Dir, "cdalists", "W910.txt"), "1200-0001 R1A NORDIC")
             Dim f = Open("http://127.0.0.1:" & port & "/cdalists/", "true")
             Assert.True(Ui.WaitFor(Function() f.ComboBox1.Enabled))
             For Each model In {"C510", "K850"}
@@ -343,6 +357,7 @@ Public Class DordaRenTests
                 Assert.Contains("Updating " & model & ".txt", f.logoutput)
             Next
             Assert.DoesNotContain("Updating K800.txt", f.logoutput)
+            Assert.Equal("1200-0001 R1A NORDIC", File.ReadAllText(IO.Path.Combine(Dir, "cdalists", "W910.txt")))
         Finally
             Done()
             server.Kill()
@@ -357,7 +372,10 @@ Public Class DordaRenTests
         Try
             Dim f = Open()
             f.ComboBox1.SelectedItem = "K850"
+            Process.Start("kill", "-STOP " & phone.Id).WaitForExit()
             f.Button13.PerformClick()
+            Threading.Thread.Sleep(700)
+            Process.Start("kill", "-CONT " & phone.Id).WaitForExit()
             Assert.True(Ui.WaitFor(Function() f.lblStatus.Text = "Phone found"))
             Assert.Equal("C510", f.ComboBox1.Text)
             Assert.Equal("RUSSIA", f.ComboBox2.Text)
@@ -377,6 +395,7 @@ Public Class DordaRenTests
             f.Button13.PerformClick()
             Threading.Thread.Sleep(300)
             f.Button14.PerformClick()
+            f.Button13.PerformClick()
             Assert.True(Ui.WaitFor(Function() f.lblStatus.Text = "Stopped"))
             Assert.Contains("~Aborted", f.logoutput)
         Finally
