@@ -20,7 +20,11 @@ Module Module1
         filename = RemoveQuotes(filename)
         WriteHelp()
         While exitApp = False
-            DoCommands(Console.ReadLine())
+            Try
+                DoCommands(Console.ReadLine())
+            Catch ex As IO.IOException
+                Console.WriteLine(ex.Message)
+            End Try
         End While
     End Sub
     Sub WriteHelp()
@@ -40,14 +44,9 @@ Module Module1
     Function GetPngHeader(ByVal size As Integer, ByVal format As String) As Byte()
         Dim temp As String = GetAsHex(size)
 
-        ' Bytes 10 and 11 take the first four hex digits of the size, so the size must be 0x10 to
-        ' 0xFFFF. For example, 500 gives "01F4", which becomes 0x01 and 0xF4.
-        Select Case temp.Length
-            Case 2
-                temp = "00" + temp
-            Case 3
-                temp = "0" + temp
-        End Select
+        ' Bytes 8 to 11 take the size as eight hex digits. For example, 500 gives "000001F4",
+        ' which becomes 0x00, 0x00, 0x01 and 0xF4.
+        temp = temp.PadLeft(8, "0"c)
         'Convert filetype to byte array
         Dim filetype() As Byte = StrToByteArray(format)
 
@@ -60,11 +59,11 @@ Module Module1
         headerarray(5) = 0
         headerarray(6) = 0
         headerarray(7) = 0
-        headerarray(8) = 0
-        headerarray(9) = 0
+        headerarray(8) = GetAsDec(temp.Substring(0, 2))
+        headerarray(9) = GetAsDec(temp.Substring(2, 2))
 
-        headerarray(10) = GetAsDec(temp.Substring(0, 2))
-        headerarray(11) = GetAsDec(temp.Substring(2, 2))
+        headerarray(10) = GetAsDec(temp.Substring(4, 2))
+        headerarray(11) = GetAsDec(temp.Substring(6, 2))
         headerarray(12) = 105 ' i
         headerarray(13) = 109 ' m
         headerarray(14) = 97 ' a
@@ -146,7 +145,7 @@ Module Module1
         End If
         ' Scans from the start of the archive for the first three bytes that equal the old offset,
         ' most significant byte first, and overwrites only that match.
-        While nostop = False
+        While nostop = False And counter + 2 < icArchive.Length
             pos1 = icArchive.GetValue(counter)
             pos2 = icArchive.GetValue(counter + 1)
             pos3 = icArchive.GetValue(counter + 2)
@@ -156,6 +155,9 @@ Module Module1
             End If
             counter += 1
         End While
+        If nostop = False Then
+            Throw New IO.IOException("Offset " & oldOffset & " not found in the ic archive!")
+        End If
 
         Dim pos1b As String = newOffset2.Substring(0, 2)
         Dim pos2b As String = newOffset2.Substring(2, 2)

@@ -14,11 +14,11 @@ Public Class IcPatcherTests
         Return path
     End Function
 
-    Private Shared Function Replace(answer As String, imageName As String) As Byte()
+    Private Shared Function Replace(answer As String, imageName As String, Optional imageSize As Integer = &H20) As Byte()
         Dim dir = Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "icp" & Guid.NewGuid().ToString("N"))).FullName
         Dim arc = MakeArchive(dir)
         Dim img = IO.Path.Combine(dir, imageName)
-        File.WriteAllBytes(img, Enumerable.Range(1, &H20).Select(Function(i) CByte(i)).ToArray())
+        File.WriteAllBytes(img, Enumerable.Range(1, imageSize).Select(Function(i) CByte(i Mod 256)).ToArray())
         SetArchive(arc)
         Console.SetIn(New StringReader(answer & vbLf))
         icPatcher.Module1.DoCommands(img)
@@ -45,5 +45,32 @@ Public Class IcPatcherTests
         ' 0x138 - 24 = 0x120, the pointer in the archive.
         Dim result = Replace("y", "138.png")
         Assert.Equal(New Byte() {0, 1, 4}, result.Skip(8).Take(3).ToArray())
+    End Sub
+
+    <Fact>
+    Sub HeaderHoldsASizeOf64KiBOrMore()
+        Dim result = Replace("n", "120.png", &H10020)
+        Assert.Equal(New Byte() {0, 1, 0, &H20}, result.Skip(&H104 + 8).Take(4).ToArray())
+    End Sub
+
+    <Fact>
+    Sub MissingImageOrOffsetIsReportedAndTheSessionGoesOn()
+        Dim dir = Ui.TempDir()
+        Dim arc = MakeArchive(dir)
+        Dim img = IO.Path.Combine(dir, "999.png")
+        File.WriteAllBytes(img, {1, 2, 3})
+        SetArchive(arc)
+        Dim output As New StringWriter
+        Console.SetOut(output)
+        Console.SetIn(New StringReader(IO.Path.Combine(dir, "none.png") & vbLf & img & vbLf & "n" & vbLf & "exit" & vbLf))
+        Try
+            icPatcher.Module1.Main()
+        Finally
+            Console.SetOut(New StreamWriter(Console.OpenStandardOutput()) With {.AutoFlush = True})
+        End Try
+        Assert.Contains("none.png", output.ToString())
+        Assert.Contains("Offset 999 not found in the ic archive!", output.ToString())
+        Assert.DoesNotContain("Image replaced!", output.ToString())
+        Assert.Equal(New Byte() {0, 1, &H20}, File.ReadAllBytes(arc).Skip(8).Take(3).ToArray())
     End Sub
 End Class
