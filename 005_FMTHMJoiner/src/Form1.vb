@@ -43,19 +43,25 @@ Public Class Form1
             Dim final() As String
             final = Split(FlashML.Text.Replace("/", "\"), "\")
             FM = final(UBound(final))
-            My.Computer.FileSystem.CopyFile(ThemeL.Text, "temp\temp.tar", True)
+            ' A folder of the join's own, new each time, so that no folder of the user's is deleted.
+            Dim tmp As String = IO.Path.GetRandomFileName()
+            My.Computer.FileSystem.CopyFile(ThemeL.Text, tmp & "\temp.tar", True)
             ' Window style 0 hides the console, and the last argument waits for 7za to exit, so
             ' Theme.xml exists before it is read.
-            wsh.Run("7za.exe e temp\temp.tar Theme.xml -otemp -y", 0, 1)
-            t = My.Computer.FileSystem.ReadAllText("temp\Theme.xml")
+            If wsh.Run("7za.exe e " & tmp & "\temp.tar Theme.xml -o" & tmp & " -y", 0, 1) <> 0 Or Not My.Computer.FileSystem.FileExists(IO.Path.Combine(tmp, "Theme.xml")) Then
+                My.Computer.FileSystem.DeleteDirectory(tmp, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                CurrentText.Text = "No Theme.xml in " & theme
+                Exit Sub
+            End If
+            t = My.Computer.FileSystem.ReadAllText(tmp & "\Theme.xml")
             ' Every closing tag gets the entry. If the tag is missing, the text is written back
             ' unchanged. Only the file name is used, e.g. "C:\menus\m.swf" gives Source='m.swf'.
-            t = Replace(t, "</Sony_Calvalin_theme>", "<Desktop_style Source='" & FM & "' Type='File'/>" & vbNewLine & "</Sony_Calvalin_theme>")
-            My.Computer.FileSystem.WriteAllText("temp\Theme.xml", t, False)
-            wsh.Run("7za.exe u temp\temp.tar temp\.\Theme.xml """ & FlashML.Text & """", 0, 1)
+            t = Replace(t, "</Sony_Calvalin_theme>", "<Desktop_style Source='" & Security.SecurityElement.Escape(FM) & "' Type='File'/>" & vbNewLine & "</Sony_Calvalin_theme>")
+            My.Computer.FileSystem.WriteAllText(tmp & "\Theme.xml", t, False)
+            wsh.Run("7za.exe u " & tmp & "\temp.tar " & tmp & "\.\Theme.xml """ & FlashML.Text & """", 0, 1)
             ' This overwrites the chosen theme, so the join is done in place.
-            My.Computer.FileSystem.CopyFile("temp\temp.tar", ThemeL.Text, True)
-            My.Computer.FileSystem.DeleteDirectory("temp", FileIO.DeleteDirectoryOption.DeleteAllContents)
+            My.Computer.FileSystem.CopyFile(tmp & "\temp.tar", ThemeL.Text, True)
+            My.Computer.FileSystem.DeleteDirectory(tmp, FileIO.DeleteDirectoryOption.DeleteAllContents)
             CurrentText.Text = FM & " has been joined to " & theme
             ' Both files must be picked again before the next join.
             ThemeSel = False

@@ -23,8 +23,12 @@ Public Class FMTHMJoinerTests
         f.Button1.PerformClick()
         Ui.Answer(Ui.PickFile(IO.Path.Combine(menus, "menu.swf")))
         f.Button2.PerformClick()
+        Dim own = IO.Directory.CreateDirectory("temp").FullName
+        File.WriteAllText(IO.Path.Combine(own, "keep.txt"), "mine")
         f.Button3.PerformClick()
         Assert.Equal("menu.swf has been joined to theme.thm", f.CurrentText.Text)
+        Assert.Equal("mine", File.ReadAllText(IO.Path.Combine(own, "keep.txt")))
+        IO.Directory.Delete(own, True)
         Dim out = IO.Directory.CreateDirectory(IO.Path.Combine(dir, "out")).FullName
         Dim p = Process.Start(New ProcessStartInfo("tar", "xf ../theme.thm") With {.WorkingDirectory = out, .UseShellExecute = False})
         p.WaitForExit()
