@@ -63,12 +63,12 @@ Public Class Form1
         ' Rebuilds the preview from the start each time, replacing whatever it showed before.
         ShowCode.Text = "<?xml version=""1.0"" encoding=""UTF-8""?>" + nLine + "<MenuItem version=""1.0"">"
         If (Label3.Text = "1") Then
-            ShowCode.Text = ShowCode.Text + nLine + "<item_text>" + nLine + "<TEXT default_lang=""en"" str=""" + EditLabel1.Text + """/>" + nLine + "</item_text>"
+            ShowCode.Text = ShowCode.Text + nLine + "<item_text>" + nLine + "<TEXT default_lang=""en"" str=""" + Security.SecurityElement.Escape(EditLabel1.Text) + """/>" + nLine + "</item_text>"
         ElseIf (Label3.Text = "2") Then
-            ShowCode.Text = ShowCode.Text + nLine + "<item_icon>" + nLine + "<LEFT str=""" + TextBox1.Text + """ />" + " (image)" + nLine + "</item_icon>"
+            ShowCode.Text = ShowCode.Text + nLine + "<item_icon>" + nLine + "<LEFT str=""" + Security.SecurityElement.Escape(TextBox1.Text) + """ />" + nLine + "</item_icon>"
         End If
 
-        ShowCode.Text = ShowCode.Text + nLine + "<item_help />" + nLine + "<item_action>" + nLine + "<ACTION type=""Internal"" str=""" + editlabel2.Text + """ />*" + nLine + "</item_action>" + nLine + "</MenuItem>"
+        ShowCode.Text = ShowCode.Text + nLine + "<item_help />" + nLine + "<item_action>" + nLine + "<ACTION type=""Internal"" str=""" + Security.SecurityElement.Escape(editlabel2.Text) + """ />*" + nLine + "</item_action>" + nLine + "</MenuItem>"
 
     End Sub
 

@@ -32,6 +32,7 @@ Public Class MenuHookTests
                                                 End Sub)
         Dim doc = XDocument.Parse(f.ShowCode.Text)
         Assert.Equal("walkman.png", doc.Root.Element("item_icon").Element("LEFT").Attribute("str").Value)
+        Assert.Equal("", doc.Root.Element("item_icon").Value.Trim())
         f.Close()
     End Sub
 
