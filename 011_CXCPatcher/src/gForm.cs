@@ -332,21 +332,23 @@ namespace CXC_Patcher
 								else
 								{
 									// Lines of two characters or fewer, such as a bare "\r", are
-									// treated as blank.
-									if (sVKPLine.Length > 2) // it's no empty string -> vkp line
+									// treated as blank; so are "#" directives and lines with fewer
+									// than three fields.
+									string[] sFields = sVKPLine.Split(new char[] {' ', '\t'}, StringSplitOptions.RemoveEmptyEntries);
+									if (sVKPLine.Length > 2 && !sVKPLine.StartsWith("#") && sFields.Length > 2) // it's no empty string -> vkp line
 									{
 										//Do patch!
 										int i2 = 0;
 										// Everything before the first ':' is taken as the hex
 										// address, so "0001A0: ..." gives 0x1A0.
 										string sHexAdrr = sVKPLine.Split(':')[0];
-										// The line is split on single spaces: field 0 is
+										// The line is split on spaces and tabs: field 0 is
 										// "address:", field 1 the old bytes, field 2 the new
 										// bytes. A normal patch writes field 2; a reverse patch
 										// writes field 1, putting back the original bytes.
-										string sHex = RemoveChars(sVKPLine.Split(' ')[2], new char[] {'\n', '\r', '\t', ' '});
+										string sHex = RemoveChars(sFields[2], new char[] {'\n', '\r', '\t', ' '});
 										if (cReverse.Checked)
-											sHex = RemoveChars(sVKPLine.Split(' ')[1], new char[] {'\n', '\r', '\t', ' '});
+											sHex = RemoveChars(sFields[1], new char[] {'\n', '\r', '\t', ' '});
 										// Anything after ';' in the chosen field is an inline
 										// comment and is cut off before the digits are parsed.
 										if (sHex.Contains(";"))
@@ -395,8 +397,12 @@ namespace CXC_Patcher
 			// Percent complete. For example, line 25 of 200 gives 12.5%.
 			double nPercent = ((double)nLine / (double)nLines) * 100;
 
-			pProgressPatch.CreateGraphics().DrawString("Processing line: " + nLine.ToString() + " / " + nLines.ToString(), new Font("Tahoma", 8.25f, FontStyle.Regular), Brushes.Black, new PointF(1, (pProgressPatch.Height / 2) - 7));
-			pProgressPatch.CreateGraphics().DrawString(Math.Round(nPercent, 1).ToString() + "%", new Font("Tahoma", 8.25f, FontStyle.Regular), Brushes.Black, new PointF(pProgressPatch.Width - 37, (pProgressPatch.Height / 2) - 7));
+			using (Graphics g = pProgressPatch.CreateGraphics())
+			using (Font font = new Font("Tahoma", 8.25f, FontStyle.Regular))
+			{
+				g.DrawString("Processing line: " + nLine.ToString() + " / " + nLines.ToString(), font, Brushes.Black, new PointF(1, (pProgressPatch.Height / 2) - 7));
+				g.DrawString(Math.Round(nPercent, 1).ToString() + "%", font, Brushes.Black, new PointF(pProgressPatch.Width - 37, (pProgressPatch.Height / 2) - 7));
+			}
 		} 
 
 		private void DrawProgressAllText(int nPatch, int nPatches)
@@ -410,8 +416,12 @@ namespace CXC_Patcher
 			if (nPercent == 100)
 				sProcessingText = "Done processing ";
 
-			pProgressAll.CreateGraphics().DrawString(sProcessingText +  nPatch.ToString() + " / " + nPatches.ToString(), new Font("Tahoma", 8.25f, FontStyle.Regular), Brushes.Black, new PointF(1, (pProgressAll.Height / 2) - 7));
-			pProgressAll.CreateGraphics().DrawString(Math.Round(nPercent, 1).ToString() + "%", new Font("Tahoma", 8.25f, FontStyle.Regular), Brushes.Black, new PointF(pProgressAll.Width - 37, (pProgressAll.Height / 2) - 7));
+			using (Graphics g = pProgressAll.CreateGraphics())
+			using (Font font = new Font("Tahoma", 8.25f, FontStyle.Regular))
+			{
+				g.DrawString(sProcessingText +  nPatch.ToString() + " / " + nPatches.ToString(), font, Brushes.Black, new PointF(1, (pProgressAll.Height / 2) - 7));
+				g.DrawString(Math.Round(nPercent, 1).ToString() + "%", font, Brushes.Black, new PointF(pProgressAll.Width - 37, (pProgressAll.Height / 2) - 7));
+			}
 		}
 		private void bPatch_Click(object sender, EventArgs e)
 		{

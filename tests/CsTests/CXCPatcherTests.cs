@@ -90,12 +90,13 @@ public class CXCPatcherTests
     }
 
     // Two patch files: the first moves its base (+100, then -80), has comment, blank and
-    // inline-comment lines; the second starts from base 0 again.
+    // inline-comment lines; the second starts from base 0 again, with a directive and doubled
+    // spaces.
     static byte[] Patch(byte[] input, bool reverse)
     {
         var dir = Ui.TempDir();
         File.WriteAllText(Path.Combine(dir, "one.vkp"), "; 10: 00 FF\r\n+100\r\n10: 00 AB\r\n\r\n-80\r\n20: 0000 CDEF;both bytes\r\n");
-        File.WriteAllText(Path.Combine(dir, "two.vkp"), "30: 00 77\n");
+        File.WriteAllText(Path.Combine(dir, "two.vkp"), "#pragma enable old_equal_ff\n30: 00 77\n40:  00  55\n");
         File.WriteAllBytes(Path.Combine(dir, "in.cxc"), input);
         var output = Path.Combine(dir, "out.cxc");
         var f = Open();
@@ -117,7 +118,7 @@ public class CXCPatcherTests
     static byte[] Patched()
     {
         var b = new byte[0x200];
-        b[0x110] = 0xAB; b[0xA0] = 0xCD; b[0xA1] = 0xEF; b[0x30] = 0x77;
+        b[0x110] = 0xAB; b[0xA0] = 0xCD; b[0xA1] = 0xEF; b[0x30] = 0x77; b[0x40] = 0x55;
         return b;
     }
 
