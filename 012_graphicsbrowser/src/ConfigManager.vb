@@ -150,7 +150,10 @@ Public Class ConfigManager
             MessageBox.Show("error")
         End Try
     End Function
-    Public Function KeyExists(ByVal Path As String, ByVal KeyName As String) As Boolean
+    ''' <summary>
+    ''' Looks among the set elements, or among the add elements when Element is "add".
+    ''' </summary>
+    Public Function KeyExists(ByVal Path As String, ByVal KeyName As String, Optional ByVal Element As String = "set") As Boolean
         If Path <> "" Then
             Section = Document.SelectSingleNode(Path)
         End If
@@ -161,7 +164,7 @@ Public Class ConfigManager
         Dim xNode As XmlNode
         For Each xNode In Section.ChildNodes
             Select Case xNode.Name
-                Case Is = "set"
+                Case Is = Element
                     If xNode.Attributes("key").Value = KeyName Then
                         Return True
                     End If
@@ -225,7 +228,7 @@ Public Class ConfigManager
             Section = Document.SelectSingleNode(Path)
         End If
         ' The empty Path makes KeyExists search the section selected just above.
-        If KeyExists("", Keyname) = True Then
+        If KeyExists("", Keyname, "add") = True Then
             Dim xNode As XmlNode
             For Each xNode In Section.ChildNodes
                 Select Case xNode.Name
@@ -247,7 +250,7 @@ Public Class ConfigManager
         If Section.HasChildNodes = False Then
             Return False
         End If
-        If KeyExists("", Keyname) = True Then
+        If KeyExists("", Keyname, "add") = True Then
             Dim xNode As XmlNode
             For Each xNode In Section.ChildNodes
                 Select Case xNode.Name

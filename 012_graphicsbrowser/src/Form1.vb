@@ -205,10 +205,10 @@ Public Class Form1
             If e.Node.Tag = "" Then
             Else
                 ' Selecting the node raises AfterSelect, which points Selected at this node's
-                ' item; the toggle below depends on that running first.
+                ' item; the item then takes the node's check state.
                 TView.SelectedNode = e.Node
 
-                If xg.gLists.Item(Selected).Checked Then
+                If Not e.Node.Checked Then
                     xg.gLists.Item(Selected).Checked = False
 
                     ' Description editing stays locked while any item is checked; checked_flag
@@ -382,10 +382,11 @@ Public Class Form1
         ImageList1.ImageSize = New Size(16, 16)
 
         ListView1.Items.Clear()
+        If TView.SelectedNode Is Nothing Then Exit Sub
 
         For i = 0 To TView.SelectedNode.Nodes.Count - 1
             Dim test As TreeNode = TView.SelectedNode.Nodes.Item(i)
-            If test.Tag <> "" Or Not test.Tag Is Nothing Or test.Tag <> "Nothing" Then
+            If test.Tag <> "" And Not test.Tag Is Nothing And test.Tag <> "Nothing" Then
                 OneImage = Image.FromFile(path2 & TView.SelectedNode.Nodes.Item(i).Tag)
                 Me.ImageList1.Images.Add(OneImage)
                 OneImage = Nothing

@@ -156,6 +156,51 @@ Public Class GraphicsBrowserTests
     End Sub
 
     <Fact>
+    Sub CheckedImageLocksTheDescriptionAfterARefresh()
+        WithConfig(Sub()
+                       Dim f = Open(Catalogue())
+                       f.TView.Nodes.Find("E001.png", True).First().Checked = True
+                       Assert.False(f.txtDescription.Enabled)
+                       f.butRefresh.PerformClick()
+                       f.TView.Nodes.Find("E001.png", True).First().Checked = True
+                       Assert.False(f.txtDescription.Enabled)
+                       f.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub TestButtonShowsTheImagesOfTheSelectedFolder()
+        WithConfig(Sub()
+                       Dim f = Open(Catalogue())
+                       f.TView.SelectedNode = Nothing
+                       f.butTest.PerformClick()
+                       Assert.Empty(f.ListView1.Items)
+                       Dim menu = f.TView.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "menu")
+                       f.TView.SelectedNode = menu
+                       f.butTest.PerformClick()
+                       Assert.Empty(f.ImageList1.Images)
+                       f.TView.SelectedNode = menu.Nodes(0)
+                       f.butTest.PerformClick()
+                       Assert.Equal({"E001.png"}, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                       f.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Sub KeysAddedAreRenamedAndRemoved()
+        Dim path = IO.Path.Combine(Ui.TempDir(), "keys.xml")
+        File.WriteAllText(path, "<settings><set key=""path"" value=""x""/></settings>")
+        Dim c As New ConfigManager(path)
+        c.Open("settings")
+        c.AddKey("", "E001.png")
+        Assert.True(c.ChangeKey("", "E001.png", "E002.png"))
+        Assert.Equal({"E002.png"}, c.ListKeys("", New List(Of String)))
+        Assert.True(c.RemoveKey("", "E002.png"))
+        Assert.Equal(0, c.NumKeys(""))
+        Assert.Equal("x", c.GetValue("", "path"))
+    End Sub
+
+    <Fact>
     Sub BackgroundColourIsKeptAndAboutNamesTheCatalogue()
         WithConfig(Sub()
                        Dim f = Open(Catalogue())
