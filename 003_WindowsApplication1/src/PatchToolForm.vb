@@ -242,6 +242,7 @@ Public Class PatchToolForm
         Try
             My.Computer.FileSystem.WriteAllText(sfd1.FileName, t1.Text, False)
         Catch ex As Exception
+            If sfd1.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
@@ -494,6 +495,7 @@ Public Class PatchToolForm
         sw1 = New StreamReader(ofd1.FileName)
         On Error Resume Next
         t1.Text = lib_top & vbCrLf & lib_bottom & vbCrLf & sw1.ReadToEnd()
+        sw1.Close()
     End Sub
 
     Private Sub ZapiszToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZapiszToolStripMenuItem.Click
@@ -506,9 +508,10 @@ Public Class PatchToolForm
         Try
             ' Append is False, so an existing file is replaced. A cancelled dialog leaves
             ' FileName empty, the write throws and the Catch swallows it, so nothing is
-            ' written.
+            ' written; any other failure is shown.
             My.Computer.FileSystem.WriteAllText(sfd1.FileName, t1.Text, False)
         Catch ex As Exception
+            If sfd1.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
@@ -578,6 +581,7 @@ Public Class PatchToolForm
         On Error Resume Next
         ' Same cancel handling as the script open; no include header is added to a library.
         t2.Text = sw1.ReadToEnd()
+        sw1.Close()
     End Sub
 
     Private Sub ZapiszToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZapiszToolStripMenuItem1.Click
@@ -591,6 +595,7 @@ Public Class PatchToolForm
             ' Same cancel handling as the script save; writes the library text in t2.
             My.Computer.FileSystem.WriteAllText(sfd1.FileName, t2.Text, False)
         Catch ex As Exception
+            If sfd1.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
@@ -608,6 +613,7 @@ Public Class PatchToolForm
         sw1 = New StreamReader(ofd1.FileName)
         On Error Resume Next
         t2.Text = sw1.ReadToEnd()
+        sw1.Close()
     End Sub
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
@@ -711,6 +717,7 @@ Public Class PatchToolForm
         Try
             My.Computer.FileSystem.WriteAllText(sfd1.FileName, t2.Text, False)
         Catch ex As Exception
+            If sfd1.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
@@ -973,6 +980,7 @@ Public Class PatchToolForm
         On Error Resume Next
         ' Both boxes get the file text, but only TextBox2 is written back on save.
         TextBox2.Text = sw1.ReadToEnd
+        sw1.Close()
         TextBox1.Text = TextBox2.Text
     End Sub
 
@@ -987,6 +995,7 @@ Public Class PatchToolForm
             ' Same cancel handling as the script save; only TextBox2 is written.
             My.Computer.FileSystem.WriteAllText(sfd1.FileName, TextBox2.Text, False)
         Catch ex As Exception
+            If sfd1.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
@@ -1020,18 +1029,19 @@ Public Class PatchToolForm
             sw1 = New StreamReader(tmp1)
             On Error Resume Next
             t1.Text = lib_top & vbCrLf & lib_bottom & vbCrLf & sw1.ReadToEnd()
+            sw1.Close()
         Next
     End Sub
     ''' <summary>
-    ''' Removes zero-length lines by round-tripping t1 through temp.t1 in the application
+    ''' Removes zero-length lines by round-tripping t1 through temp.t1 in the temporary
     ''' folder, which is overwritten each time and left in place. Lines holding only spaces or
     ''' tabs are kept. Every kept line ends with CR LF, the last included, and an empty t1 stays
     ''' empty. A failure writing the file is not caught here and ends the calling handler.
     ''' </summary>
     Private Sub pustelinie()
         ' Usuwanie pustych linii
-        My.Computer.FileSystem.WriteAllText(System.Windows.Forms.Application.StartupPath & "\temp.t1", t1.Text, False)
-        Dim kompilacja01 As String = System.Windows.Forms.Application.StartupPath & "\temp.t1"
+        My.Computer.FileSystem.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "temp.t1"), t1.Text, False)
+        Dim kompilacja01 As String = IO.Path.Combine(IO.Path.GetTempPath(), "temp.t1")
         Dim dlugosc1 As Long, nazwa1 As String
         dlugosc1 = 0
         nazwa1 = ""
@@ -1059,8 +1069,8 @@ Public Class PatchToolForm
     ''' </summary>
     Private Sub komenty()
         'Usuwanie komentarzy
-        My.Computer.FileSystem.WriteAllText(System.Windows.Forms.Application.StartupPath & "\temp.t1", t1.Text, False)
-        Dim kompilacja01 As String = System.Windows.Forms.Application.StartupPath & "\temp.t1"
+        My.Computer.FileSystem.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "temp.t1"), t1.Text, False)
+        Dim kompilacja01 As String = IO.Path.Combine(IO.Path.GetTempPath(), "temp.t1")
         Dim dlugosc1 As Long, nazwa1 As String
         dlugosc1 = 0
         nazwa1 = ""
@@ -1104,9 +1114,9 @@ Public Class PatchToolForm
             ' Any nonzero count counts as true, and line and column are then taken at the end
             ' of the selection.
             If zaznaczono Then
-                Dim koniec As Integer = t1.SelectionStart + zaznaczono
+                Dim koniec As Integer = t1.SelectionStart + t1.SelectionLength
                 ss.Items.Item(5).Text = t1.GetLineFromCharIndex(koniec) + 1
-                ss.Items.Item(7).Text = (koniec - t1.GetFirstCharIndexOfCurrentLine() + 1)
+                ss.Items.Item(7).Text = (koniec - t1.GetFirstCharIndexFromLine(t1.GetLineFromCharIndex(koniec)) + 1)
             Else
                 ss.Items.Item(5).Text = (t1.GetLineFromCharIndex(pozycja) + 1)
                 ' Line and column are shown 1-based.
