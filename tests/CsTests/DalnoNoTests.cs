@@ -69,6 +69,29 @@ public class DalnoNoTests
         Assert.Equal("Couldn't identify zlib header.", e.Message);
     }
 
+    // The descriptors this process holds open on the file.
+    static int OpenHandles(string path)
+    {
+        var ls = System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo("ls", "-l /proc/" + System.Diagnostics.Process.GetCurrentProcess().Id + "/fd") { UseShellExecute = false, RedirectStandardOutput = true });
+        return ls.StandardOutput.ReadToEnd().Split('\n').Count(l => l.EndsWith(" " + path));
+    }
+
+    [Fact]
+    public void DecryptReadsTheSizeAndLetsTheFileGo()
+    {
+        var dir = TempDir();
+        var good = Path.Combine(dir, "good");
+        File.WriteAllBytes(good, new byte[16].Concat(new byte[] { 0x5A, 1, 0x40, 0, 0xF0, 0, 0, 0 }).ToArray());
+        int x, y;
+        new DalnoNo.Zlib().decrypt(good, out x, out y);
+        Assert.Equal(new[] { 320, 240 }, new[] { x, y });
+        Assert.Equal(0, OpenHandles(good));
+        var bad = Path.Combine(dir, "bad");
+        File.WriteAllBytes(bad, new byte[24]);
+        Assert.Throws<Exception>(() => new DalnoNo.Zlib().decrypt(bad, out x, out y));
+        Assert.Equal(0, OpenHandles(bad));
+    }
+
     [Fact]
     public void CompressedFileUncompressesBack()
     {

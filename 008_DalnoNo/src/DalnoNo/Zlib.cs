@@ -42,6 +42,9 @@ namespace DalnoNo
                 }
             }
 
+            fs.Close();
+            br.Close();
+
             Bitmap img = new Bitmap(x, y);
 
             string[] split = output.Split('|');
@@ -56,37 +59,33 @@ namespace DalnoNo
 
                 }
 
-            fs.Close();
-            br.Close();
-
             return img;
         }
         public void decrypt(string path, out int x, out int y)
         {
-            FileStream fs = File.OpenRead(path);
-            BinaryReader br = new BinaryReader(fs);
-
-
-            // Offset 16 must hold 0x5A; any other value throws.
-            br.BaseStream.Position = 16;
-            byte b = br.ReadByte();
-
-            if (Converters.DecimalToBase(Convert.ToInt32(b), 16) == "5A")
+            using (FileStream fs = File.OpenRead(path))
+            using (BinaryReader br = new BinaryReader(fs))
             {
-                br.BaseStream.Position = 17;
-                byte[] x_arry = br.ReadBytes(2);
-                br.BaseStream.Position = 19;
-                byte[] y_arry = br.ReadBytes(2);
+                // Offset 16 must hold 0x5A; any other value throws.
+                br.BaseStream.Position = 16;
+                byte b = br.ReadByte();
 
-                // Width and height are two-byte big-endian values, e.g. bytes 01 40 give 320.
-                x = Converters.BaseToDecimal(BitConverter.ToString(x_arry).Replace("-", ""), 16);
-                y = Converters.BaseToDecimal(BitConverter.ToString(y_arry).Replace("-", ""), 16);
+                if (Converters.DecimalToBase(Convert.ToInt32(b), 16) == "5A")
+                {
+                    br.BaseStream.Position = 17;
+                    byte[] x_arry = br.ReadBytes(2);
+                    br.BaseStream.Position = 19;
+                    byte[] y_arry = br.ReadBytes(2);
 
-                br.BaseStream.Position = 23;
+                    // Width and height are two-byte big-endian values, e.g. bytes 01 40 give 320.
+                    x = Converters.BaseToDecimal(BitConverter.ToString(x_arry).Replace("-", ""), 16);
+                    y = Converters.BaseToDecimal(BitConverter.ToString(y_arry).Replace("-", ""), 16);
+
+                    br.BaseStream.Position = 23;
+                }
+                else
+                    throw new Exception("Couldn't identify zlib header.");
             }
-            else
-                throw new Exception("Couldn't identify zlib header.");
-
         }
         /// <summary>
         /// Same layout as decrypt but shifted 12 bytes later: marker at 28, size at 29 and 31,
@@ -137,10 +136,11 @@ namespace DalnoNo
         }
         public void compressFile(string inFile, string outFile)
         {
+            // The input is opened first, so a missing input leaves no output stream open.
+            FileStream fs = new System.IO.FileStream(inFile, FileMode.Open);
             System.IO.FileStream writer = new System.IO.FileStream(outFile, FileMode.Create);
             // -1 asks zlib for its default compression level.
             ZOutputStream outZStream = new ZOutputStream(writer, -1);
-            FileStream fs = new System.IO.FileStream(inFile, FileMode.Open);
             try
             {
                 CopyStream(fs, outZStream);
@@ -169,17 +169,23 @@ namespace DalnoNo
 
 
 
-            while (eof != (integer = inZStream.Read()))
+            try
             {
-                position++;
-                byte b = (byte)integer;
-                writer.WriteByte(b);
+                while (eof != (integer = inZStream.Read()))
+                {
+                    position++;
+                    byte b = (byte)integer;
+                    writer.WriteByte(b);
 
-                if (position >= length)
-                    break;
+                    if (position >= length)
+                        break;
+                }
             }
-            inZStream.Close();
-            writer.Close();
+            finally
+            {
+                inZStream.Close();
+                writer.Close();
+            }
         }
     }
 }
