@@ -6,19 +6,25 @@ using Xunit;
 
 public class PngSoftkeyResizerTests
 {
+    static void Resize(string src, Bitmap bmp)
+    {
+        using (bmp) bmp.Save(src, System.Drawing.Imaging.ImageFormat.Png);
+        Console.SetIn(new StringReader("\n"));
+        var main = typeof(Png_softkey_resizer.Program).GetMethod("Main", BindingFlags.NonPublic | BindingFlags.Static);
+        main.Invoke(null, new object[] { new[] { src } });
+    }
+
     [Fact]
     public void ResizesToSoftkeyHeightAndSavesBeside()
     {
         var dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "psr" + Guid.NewGuid().ToString("N"))).FullName;
-        var src = Path.Combine(dir, "key.png");
-        using (var bmp = new Bitmap(100, 40)) bmp.Save(src);
-        Console.SetIn(new StringReader("\n"));
-        var main = typeof(Png_softkey_resizer.Program).GetMethod("Main", BindingFlags.NonPublic | BindingFlags.Static);
-        main.Invoke(null, new object[] { new[] { src } });
-        using (var result = Image.FromFile(Path.Combine(dir, "key2.png")))
-        {
-            Assert.Equal(88, result.Width);
-            Assert.Equal(28, result.Height);
-        }
+        Resize(Path.Combine(dir, "key.png"), new Bitmap(100, 40));
+        Resize(Path.Combine(dir, "KEY.PNG"), new Bitmap(100, 40, System.Drawing.Imaging.PixelFormat.Format8bppIndexed));
+        foreach (var name in new[] { "key2.png", "KEY2.PNG" })
+            using (var result = Image.FromFile(Path.Combine(dir, name)))
+            {
+                Assert.Equal(88, result.Width);
+                Assert.Equal(28, result.Height);
+            }
     }
 }

@@ -8,8 +8,9 @@ namespace DalnoNo
         public int h;
         public Image ImageResize(Image SourceImage, int NewHeight, int NewWidth)
         {
-            // The copy keeps the source pixel format so transparency survives.
-            Bitmap tmpImage = new Bitmap(NewWidth, NewHeight, SourceImage.PixelFormat);
+            // The copy keeps the source pixel format so transparency survives; an indexed one,
+            // which cannot be drawn on, becomes 32-bit ARGB.
+            Bitmap tmpImage = new Bitmap(NewWidth, NewHeight, (SourceImage.PixelFormat & System.Drawing.Imaging.PixelFormat.Indexed) != 0 ? System.Drawing.Imaging.PixelFormat.Format32bppArgb : SourceImage.PixelFormat);
             Graphics grp = Graphics.FromImage(tmpImage);
             grp.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.HighQuality;
             grp.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic;
@@ -32,6 +33,7 @@ namespace DalnoNo
             {
                 this.h = img.Height - th;
             }
+            img.Dispose();
         }
     }
 }

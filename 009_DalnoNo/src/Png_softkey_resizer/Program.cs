@@ -13,10 +13,15 @@ namespace Png_softkey_resizer
             images ath = new images();
             // The file at args[0] is read twice, once here for the size.
             ath.newSize(args[0]);
+            if (ath.w == 0)
+            {
+                Console.WriteLine("Image too narrow to resize");
+                return;
+            }
             Image image = Image.FromFile(args[0]);
-            // Arguments go in height, width order; the output name only changes where the path
-            // contains lowercase ".png".
-            ath.ImageResize(image, ath.h, ath.w).Save(args[0].Replace(".png","2.png"));
+            // Arguments go in height, width order; the output takes the name with "2" added
+            // before the extension.
+            ath.ImageResize(image, ath.h, ath.w).Save(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(args[0]), System.IO.Path.GetFileNameWithoutExtension(args[0]) + "2" + System.IO.Path.GetExtension(args[0])));
             Console.WriteLine("Image resized into " + ath.w + "x" + ath.h);
             Console.ReadLine();
         }
