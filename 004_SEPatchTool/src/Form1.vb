@@ -22,6 +22,9 @@ Public Class Form1
     End Sub
 
     Private Sub btnSearch_Click(sender As System.Object, e As System.EventArgs) Handles btnSearch.Click
+        ' Padded here too, as on leaving the boxes, for a box that never had the focus.
+        txtSearchString_LostFocus(sender, e)
+        txtReplace_LostFocus(sender, e)
        SearchMain(txtFile.Text, txtSearchString.Text, txtReplace.Text)
     End Sub
     Private Sub txtSearchString_LostFocus(sender As Object, e As System.EventArgs) Handles txtSearchString.LostFocus
@@ -61,7 +64,7 @@ Public Class Form1
         If cbxComment.Checked = True Then comcom = ";" Else comcom = ""
         'If there is no file, well, thats the end of it
         If Not System.IO.File.Exists(filename) Then Exit Function
-        mainread = New System.IO.FileStream(filename, IO.FileMode.Open)
+        mainread = New System.IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
         ' The header is only written for a fresh patch, so added searches are not given a second
         ' header.
         If cbxAddToPatch.Checked = False Or txtPatch.Text = "" Then
@@ -375,5 +378,6 @@ Public Class Form1
             ' Each line is rejoined with vbNewLine, whatever line ending the file used.
             txtPatchTester.Text = txtPatchTester.Text & freader.ReadLine & vbNewLine
         End While
+        freader.Close()
     End Sub
 End Class

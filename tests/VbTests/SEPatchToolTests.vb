@@ -57,6 +57,19 @@ Public Class SEPatchToolTests
     End Sub
 
     <Fact>
+    Sub SearchFromABoxNeverFocusedIsPadded()
+        Dim f = Open()
+        f.TabControl1.SelectedTab = f.tabSettings
+        f.txtFile.Text = Raw()
+        f.TabControl1.SelectedTab = f.tabPatchGenerator
+        f.txtSearchString.Text = ""
+        f.txtReplace.Text = "1"
+        f.btnSearch.PerformClick()
+        Assert.Equal(";4: 00000000 00000001", f.txtPatch.Lines.Last())
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub SearchAndReplaceArePaddedToEightDigitsOnLeaving()
         Dim f = Open()
         f.txtSearchString.Focus()
