@@ -2,8 +2,8 @@ Public Class Form1
 
     Private Sub Btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Save.Click
         Dim DoSave As Boolean = False
-        FolderBrowserDialog.ShowDialog()
-        ' Only an empty SelectedPath ends the save here. The dialog's return value is not checked.
+        ' A cancelled dialog ends the save, as does an empty SelectedPath.
+        If FolderBrowserDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If FolderBrowserDialog.SelectedPath = "" Then Exit Sub
         If System.IO.File.Exists(FolderBrowserDialog.SelectedPath & "/FONTS.xml") Then
             Dim Answer As MsgBoxResult = MessageBox.Show("FONTS.xml already exists in the selected directory. Overwrite?", "Overwrite Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
