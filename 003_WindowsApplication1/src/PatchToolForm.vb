@@ -1040,8 +1040,8 @@ Public Class PatchToolForm
     ''' </summary>
     Private Sub pustelinie()
         ' Usuwanie pustych linii
-        My.Computer.FileSystem.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "temp.t1"), t1.Text, False)
         Dim kompilacja01 As String = IO.Path.Combine(IO.Path.GetTempPath(), "temp.t1")
+        My.Computer.FileSystem.WriteAllText(kompilacja01, t1.Text, False)
         Dim dlugosc1 As Long, nazwa1 As String
         dlugosc1 = 0
         nazwa1 = ""
@@ -1069,8 +1069,8 @@ Public Class PatchToolForm
     ''' </summary>
     Private Sub komenty()
         'Usuwanie komentarzy
-        My.Computer.FileSystem.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "temp.t1"), t1.Text, False)
         Dim kompilacja01 As String = IO.Path.Combine(IO.Path.GetTempPath(), "temp.t1")
+        My.Computer.FileSystem.WriteAllText(kompilacja01, t1.Text, False)
         Dim dlugosc1 As Long, nazwa1 As String
         dlugosc1 = 0
         nazwa1 = ""
