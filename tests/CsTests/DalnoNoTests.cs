@@ -6,11 +6,6 @@ using Xunit;
 
 public class DalnoNoTests
 {
-    static string TempDir()
-    {
-        return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "dnt" + Guid.NewGuid().ToString("N"))).FullName;
-    }
-
     // icPatcher's layout: 0x100 bytes of other data, then a 24-byte IC header and the picture.
     static string Archive(string dir, byte[] entry)
     {
@@ -25,7 +20,7 @@ public class DalnoNoTests
     [InlineData("jpeg")]
     public void TakesThePictureOutOfTheArchive(string type)
     {
-        var dir = TempDir();
+        var dir = Ui.TempDir();
         var picture = Enumerable.Range(1, 0x30).Select(i => (byte)i).ToArray();
         var output = Path.Combine(dir, "out." + type);
         DalnoNo.Program.Main(new[] { Archive(dir, picture), type, "100", "30", output });
@@ -36,7 +31,7 @@ public class DalnoNoTests
     // then the zlib data of the pixels (each ARGB value stored low byte first).
     static byte[] ZlibEntry(byte marker, int[] argb, int w, int h)
     {
-        var dir = TempDir();
+        var dir = Ui.TempDir();
         var raw = Path.Combine(dir, "raw");
         File.WriteAllBytes(raw, argb.SelectMany(BitConverter.GetBytes).ToArray());
         new DalnoNo.Zlib().compressFile(raw, raw + ".z");
@@ -49,7 +44,7 @@ public class DalnoNoTests
     {
         var pixels = new[] { unchecked((int)0xFF112233), unchecked((int)0x80FF0000), 0x00000000, unchecked((int)0xFFFFFFFF), unchecked((int)0xFF00FF00), unchecked((int)0xFF0000FF) };
         var entry = ZlibEntry(0x5A, pixels, 3, 2);
-        var dir = TempDir();
+        var dir = Ui.TempDir();
         var archive = Path.Combine(dir, "archive.ic");
         File.WriteAllBytes(archive, new byte[0x40].Concat(entry).ToArray());
         var output = Path.Combine(dir, "out.png");
@@ -79,7 +74,7 @@ public class DalnoNoTests
     [Fact]
     public void DecryptReadsTheSizeAndLetsTheFileGo()
     {
-        var dir = TempDir();
+        var dir = Ui.TempDir();
         var good = Path.Combine(dir, "good");
         File.WriteAllBytes(good, new byte[16].Concat(new byte[] { 0x5A, 1, 0x40, 0, 0xF0, 0, 0, 0 }).ToArray());
         int x, y;
@@ -95,7 +90,7 @@ public class DalnoNoTests
     [Fact]
     public void CompressedFileUncompressesBack()
     {
-        var dir = TempDir();
+        var dir = Ui.TempDir();
         var data = Enumerable.Range(0, 4 * 50).Select(i => (byte)(i % 7)).ToArray();
         File.WriteAllBytes(Path.Combine(dir, "a"), data);
         var z = new DalnoNo.Zlib();

@@ -17,7 +17,7 @@ public class PngSoftkeyResizerTests
     [Fact]
     public void ResizesToSoftkeyHeightAndSavesBeside()
     {
-        var dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "psr" + Guid.NewGuid().ToString("N"))).FullName;
+        var dir = Ui.TempDir();
         Resize(Path.Combine(dir, "key.png"), new Bitmap(100, 40));
         Resize(Path.Combine(dir, "KEY.PNG"), new Bitmap(100, 40, System.Drawing.Imaging.PixelFormat.Format8bppIndexed));
         foreach (var name in new[] { "key2.png", "KEY2.PNG" })

@@ -15,7 +15,7 @@ Public Class IcPatcherTests
     End Function
 
     Private Shared Function Replace(answer As String, imageName As String, Optional imageSize As Integer = &H20) As Byte()
-        Dim dir = Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "icp" & Guid.NewGuid().ToString("N"))).FullName
+        Dim dir = Ui.TempDir()
         Dim arc = MakeArchive(dir)
         Dim img = IO.Path.Combine(dir, imageName)
         File.WriteAllBytes(img, Enumerable.Range(1, imageSize).Select(Function(i) CByte(i Mod 256)).ToArray())
