@@ -1116,7 +1116,7 @@ Public Class PatchToolForm
             If zaznaczono Then
                 Dim koniec As Integer = t1.SelectionStart + t1.SelectionLength
                 ss.Items.Item(5).Text = t1.GetLineFromCharIndex(koniec) + 1
-                ss.Items.Item(7).Text = (koniec - t1.GetFirstCharIndexFromLine(t1.GetLineFromCharIndex(koniec)) + 1)
+                ss.Items.Item(7).Text = (koniec - t1.GetFirstCharIndexOfCurrentLine() + 1)
             Else
                 ss.Items.Item(5).Text = (t1.GetLineFromCharIndex(pozycja) + 1)
                 ' Line and column are shown 1-based.

@@ -123,6 +123,12 @@ Public Class PatchToolTests
         f.PokażStatusToolStripMenuItem.PerformClick()
         Assert.Equal("2 znaków", strip.Items(1).Text)
         Assert.Equal("3", strip.Items(3).Text)
+        f.t1.Text = "MOVS R0, R1" & vbCrLf & "ADDS R0, #1" & vbCrLf & "BX LR"
+        For Each start In {0, 13}
+            f.t1.Select(start, 4)
+            f.PokażStatusToolStripMenuItem.PerformClick()
+            Assert.Equal("5", strip.Items(7).Text)
+        Next
         f.Close()
     End Sub
 End Class
