@@ -12,7 +12,6 @@ Public Class frmList
             ' Populate CDA/Revision Panel From External File
             Dim cdaArray() As String = IO.File.ReadAllLines(My.Application.Info.DirectoryPath & "\cdalists\" & Form1.ComboBox1.Text & ".txt")
             cdaitems = IO.File.ReadAllLines(My.Application.Info.DirectoryPath & "\cdalists\" & Form1.ComboBox1.Text & ".txt")
-            Dim container As String
             Dim cda As String
             Dim revision As String
             Dim region As String
@@ -20,17 +19,15 @@ Public Class frmList
                 ' A line with fewer than three space-separated fields throws, ending the loop;
                 ' earlier rows stay and later ones are skipped.
                 For Each item In cdaArray
-                    container = item
                     ' Splits on single spaces, so only the first word of the region shows: "A1 R2
                     ' East Asia" gives region "East".
-                    Dim items() As String = container.Split(" ")
-                    Dim itemz_count As String = items.Length.ToString
+                    Dim items() As String = item.Split(" ")
                     cda = items(0)
                     revision = items(1)
                     region = items(2)
-                    Dim itemz1 = Me.ListView1.Items.Add(cda)
-                    itemz1.SubItems.Add(revision)
-                    itemz1.SubItems.Add(region)
+                    Dim listItem = Me.ListView1.Items.Add(cda)
+                    listItem.SubItems.Add(revision)
+                    listItem.SubItems.Add(region)
                 Next
             Catch ex As Exception
                 Form1.log("Error: CDA List invalid")

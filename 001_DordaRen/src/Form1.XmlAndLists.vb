@@ -347,8 +347,8 @@ Partial Public Class Form1
                 Dim doc As Object = CreateObject("Microsoft.XMLHTTP")
                 ' False makes the request synchronous: send blocks the UI thread until the
                 ' response arrives or fails.
-                Dim bool As Boolean = False
-                doc.open("GET", URLCDALISTS & ComboBox1.Text & ".txt", bool)
+                Dim bAsync As Boolean = False
+                doc.open("GET", URLCDALISTS & ComboBox1.Text & ".txt", bAsync)
                 doc.send()
                 Dim text As String = doc.responseText
                 ' VB treats Nothing and "" as equal here, so an empty response body is also
