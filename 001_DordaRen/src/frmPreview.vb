@@ -12,12 +12,12 @@ Public Class frmPreview
     Private Declare Function LockWindowUpdate Lib "user32" (ByVal hWnd As Integer) As Integer
     Public Function Highlight() As String
         Dim cursorPos = RichTextBox1.SelectionStart
-        For Each tok As Match In keyWordsBlue.Matches(RichTextBox1.Text)
-            RichTextBox1.Select(tok.Index, tok.Length)
+        For Each txtMatch As Match In keyWordsBlue.Matches(RichTextBox1.Text)
+            RichTextBox1.Select(txtMatch.Index, txtMatch.Length)
             RichTextBox1.SelectionColor = Color.Blue
         Next
-        For Each tok As Match In keyWordsMaroon.Matches(RichTextBox1.Text)
-            RichTextBox1.Select(tok.Index, tok.Length)
+        For Each txtMatch As Match In keyWordsMaroon.Matches(RichTextBox1.Text)
+            RichTextBox1.Select(txtMatch.Index, txtMatch.Length)
             RichTextBox1.SelectionColor = Color.Maroon
         Next
         RichTextBox1.Select(cursorPos, 0)
