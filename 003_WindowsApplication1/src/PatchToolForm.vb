@@ -746,11 +746,11 @@ Public Class PatchToolForm
         ' An empty wildcard array lists every file, recursing into all subfolders. An empty or
         ' missing folder in pathbox throws out of the handler. Results are appended without
         ' clearing ListBox1, so a second click lists each file again.
-        For Each tok As String In My.Computer.FileSystem.GetFiles(pathbox.Text, FileIO.SearchOption.SearchAllSubDirectories, New String() {})
+        For Each filePath As String In My.Computer.FileSystem.GetFiles(pathbox.Text, FileIO.SearchOption.SearchAllSubDirectories, New String() {})
             ' The last four characters must equal ".asm" exactly, and the comparison is
             ' case-sensitive, so ".ASM" files are not listed.
-            If Mid(tok, tok.Length - 3, 4) = ".asm" Then
-                ListBox1.Items.Add(tok)
+            If Mid(filePath, filePath.Length - 3, 4) = ".asm" Then
+                ListBox1.Items.Add(filePath)
             End If
         Next
     End Sub
@@ -1015,15 +1015,14 @@ Public Class PatchToolForm
         Dim lib_top As String
         lib_top = "include""" & libbox.Text & """"
         Dim files As String() = e.Data.GetData(DataFormats.FileDrop, False)
-        Dim tmp1, tmp2 As String
+        Dim tmp1 As String
 
 
         ' Each dropped file overwrites t1 in turn, so with several files only the last one
         ' stays. On Error Resume Next takes effect only once it is reached. A failure opening
         ' the first file therefore propagates, while failures on later files are skipped and
         ' leave t1 as the previous file set it.
-        For Each tmp2 In files
-            tmp1 = tmp2
+        For Each tmp1 In files
 
             Dim sw1 As System.IO.StreamReader
             sw1 = New StreamReader(tmp1)
@@ -1099,7 +1098,6 @@ Public Class PatchToolForm
 
         Dim pozycja As Integer = t1.SelectionStart
         Dim iloscLinii As Integer = t1.GetLineFromCharIndex(pozycja) 'pierwsza zaznaczona linia 
-        Dim dfr As Integer = pozycja - t1.GetFirstCharIndexFromLine(iloscLinii) ' pozycja wewnątrz linii 
         ' Each line break spanned by the selection counts as two characters (CR LF) and is
         ' subtracted. Selecting "AB", CR LF, "CD" has length 6 across one break, giving 4.
         Dim zaznaczono As Integer = t1.SelectionLength - (t1.GetLineFromCharIndex(pozycja + t1.SelectionLength) - iloscLinii) * 2
