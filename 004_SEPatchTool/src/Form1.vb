@@ -2,10 +2,6 @@ Public Class Form1
 
 
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
 
     Private Sub btnOpen_Click(sender As System.Object, e As System.EventArgs) Handles btnOpen.Click
         OpenFileDialog1.Filter = "raw main (*.raw)|*.raw|All files (*.*)|*.*"
@@ -294,10 +290,6 @@ Public Class Form1
         End While
         fread.Close()
     End Function
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 
     Private Sub txtBaseAddress_TextChanged(sender As Object, e As System.EventArgs) Handles txtBaseAddress.TextChanged
