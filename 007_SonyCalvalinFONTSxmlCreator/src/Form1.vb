@@ -1,16 +1,16 @@
 Public Class Form1
 
     Private Sub Btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Save.Click
-        Dim DoSave As Boolean = False
+        Dim SkipSave As Boolean = False
         ' A cancelled dialog ends the save, as does an empty SelectedPath.
         If FolderBrowserDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If FolderBrowserDialog.SelectedPath = "" Then Exit Sub
         If System.IO.File.Exists(FolderBrowserDialog.SelectedPath & "/FONTS.xml") Then
             Dim Answer As MsgBoxResult = MessageBox.Show("FONTS.xml already exists in the selected directory. Overwrite?", "Overwrite Confirmation", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            ' A True DoSave means skip the write, and only an explicit No sets it.
-            If Answer = MsgBoxResult.No Then DoSave = True
+            ' Only an explicit No skips the write.
+            If Answer = MsgBoxResult.No Then SkipSave = True
         End If
-        If DoSave = True Then Exit Sub
+        If SkipSave = True Then Exit Sub
         ' This creates FONTS.xml or truncates an existing one.
         Dim objWriter As New System.IO.StreamWriter(FolderBrowserDialog.SelectedPath & "/FONTS.xml")
         ' The four text box values go into the XML exactly as typed, with no escaping, so they
