@@ -70,7 +70,7 @@ namespace DalnoNo
                 br.BaseStream.Position = 16;
                 byte b = br.ReadByte();
 
-                if (Converters.DecimalToBase(Convert.ToInt32(b), 16) == "5A")
+                if (Converters.DecimalToBase(b, 16) == "5A")
                 {
                     br.BaseStream.Position = 17;
                     byte[] x_arry = br.ReadBytes(2);
@@ -99,7 +99,7 @@ namespace DalnoNo
             br.BaseStream.Position = 28;
             byte b = br.ReadByte();
 
-            if (Converters.DecimalToBase(Convert.ToInt32(b), 16) == "5A")
+            if (Converters.DecimalToBase(b, 16) == "5A")
             {
                 br.BaseStream.Position = 29;
                 byte[] x_arry = br.ReadBytes(2);
