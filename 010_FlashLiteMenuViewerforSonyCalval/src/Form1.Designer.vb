@@ -34,7 +34,7 @@ Partial Class Form1
         Me.SelectDeviceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CseriesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SonyCalvalinC510ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TestToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SonyCalvalinC702ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SonyCalvalinC902ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SonyCalvalinC903ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.SonyCalvalinC905ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
@@ -123,7 +123,7 @@ Partial Class Form1
         '
         'CseriesToolStripMenuItem
         '
-        Me.CseriesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SonyCalvalinC510ToolStripMenuItem, Me.TestToolStripMenuItem, Me.SonyCalvalinC902ToolStripMenuItem, Me.SonyCalvalinC903ToolStripMenuItem1, Me.SonyCalvalinC905ToolStripMenuItem1})
+        Me.CseriesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SonyCalvalinC510ToolStripMenuItem, Me.SonyCalvalinC702ToolStripMenuItem, Me.SonyCalvalinC902ToolStripMenuItem, Me.SonyCalvalinC903ToolStripMenuItem1, Me.SonyCalvalinC905ToolStripMenuItem1})
         Me.CseriesToolStripMenuItem.Name = "CseriesToolStripMenuItem"
         Me.CseriesToolStripMenuItem.Size = New System.Drawing.Size(226, 22)
         Me.CseriesToolStripMenuItem.Text = "Sony Calvalin C-series"
@@ -134,11 +134,11 @@ Partial Class Form1
         Me.SonyCalvalinC510ToolStripMenuItem.Size = New System.Drawing.Size(175, 22)
         Me.SonyCalvalinC510ToolStripMenuItem.Text = "Sony Calvalin C510"
         '
-        'TestToolStripMenuItem
+        'SonyCalvalinC702ToolStripMenuItem
         '
-        Me.TestToolStripMenuItem.Name = "TestToolStripMenuItem"
-        Me.TestToolStripMenuItem.Size = New System.Drawing.Size(175, 22)
-        Me.TestToolStripMenuItem.Text = "Sony Calvalin C702"
+        Me.SonyCalvalinC702ToolStripMenuItem.Name = "SonyCalvalinC702ToolStripMenuItem"
+        Me.SonyCalvalinC702ToolStripMenuItem.Size = New System.Drawing.Size(175, 22)
+        Me.SonyCalvalinC702ToolStripMenuItem.Text = "Sony Calvalin C702"
         '
         'SonyCalvalinC902ToolStripMenuItem
         '
@@ -354,7 +354,7 @@ Partial Class Form1
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents CseriesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SonyCalvalinC702ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SonyCalvalinC902ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SonyCalvalinC903ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SonyCalvalinC905ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

@@ -39,8 +39,7 @@ Public Class Form1
             ElseIf My.Computer.FileSystem.ReadAllText(FILE_NAME) = "2" Then
                 SonyCalvalinC905ToolStripMenuItem1.PerformClick()
             ElseIf My.Computer.FileSystem.ReadAllText(FILE_NAME) = "3" Then
-                ' Value 3 selects the menu item whose text is "Sony Calvalin C702".
-                TestToolStripMenuItem.PerformClick()
+                SonyCalvalinC702ToolStripMenuItem.PerformClick()
             ElseIf My.Computer.FileSystem.ReadAllText(FILE_NAME) = "4" Then
                 SonyCalvalinC510ToolStripMenuItem.PerformClick()
             ElseIf My.Computer.FileSystem.ReadAllText(FILE_NAME) = "5" Then
@@ -143,7 +142,7 @@ Public Class Form1
             Exit Sub
         End If
     End Sub
-    Private Sub TestToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestToolStripMenuItem.Click
+    Private Sub SonyCalvalinC702ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SonyCalvalinC702ToolStripMenuItem.Click
         AxShockwaveFlash1.Height = 320
         AxShockwaveFlash1.Width = 240
         PictureBox.BackgroundImage = My.Resources.C702
