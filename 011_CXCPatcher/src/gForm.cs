@@ -150,7 +150,7 @@ namespace CXC_Patcher
 					lvVKPList.Items.Remove(lvi);
 			}
 		}
-		private void bVKP_Edit_Click(object sender, EventArgs ez)
+		private void bVKP_Edit_Click(object sender, EventArgs e)
 		{
 			// Only one selected item is opened for editing.
 			if(lvVKPList.Items.Count != 0 && lvVKPList.SelectedItems.Count == 1)
