@@ -1,6 +1,5 @@
 Public Class Form1
-    Dim path2 As String = ""
-    Dim path As String = ""
+    Dim catalogueFolder As String = ""
     ''' <summary>
     ''' Index of the selected item in xg.gLists, or -1 when none.
     ''' </summary>
@@ -30,9 +29,9 @@ Public Class Form1
             ' A remembered catalogue that no longer exists is ignored and the tree stays empty.
             If System.IO.File.Exists(lastpath) = True Then
                 SSlblPath.Text = lastpath
-                ' path2 is the catalogue's folder with a trailing separator; image file names are
-                ' appended to it directly everywhere else.
-                path2 = GetAllButLastNode(lastpath) & IO.Path.DirectorySeparatorChar
+                ' catalogueFolder ends with a separator; image file names are appended to it directly
+                ' everywhere else.
+                catalogueFolder = GetAllButLastNode(lastpath) & IO.Path.DirectorySeparatorChar
                 configF = New ConfigManager(lastpath)
                 configF.Open("graphics")
 
@@ -103,7 +102,7 @@ Public Class Form1
                         AddNodeTreeView("root\" & xg.gLists.Item(i).Name, xg.gLists.Item(i).Name, TView)
                     ElseIf Dmode = "changed" Then
                         ' Changed view reads and checksums every image file on each refresh.
-                        If is_imaged_changed(path2 & xg.gLists.Item(i).Name, i) Then AddNodeTreeView("root\" & xg.gLists.Item(i).Name, xg.gLists.Item(i).Name, TView)
+                        If is_imaged_changed(catalogueFolder & xg.gLists.Item(i).Name, i) Then AddNodeTreeView("root\" & xg.gLists.Item(i).Name, xg.gLists.Item(i).Name, TView)
                     End If
                 ElseIf Vmode = "folders" Then
                     If Dmode = "all" Then
@@ -113,7 +112,7 @@ Public Class Form1
                             AddNodeTreeView("root\" & xg.gLists.Item(i).Path & "\" & xg.gLists.Item(i).Name, xg.gLists.Item(i).Name, TView)
                         End If
                     ElseIf Dmode = "changed" Then
-                        If is_imaged_changed(path2 & xg.gLists.Item(i).Name, i) Then
+                        If is_imaged_changed(catalogueFolder & xg.gLists.Item(i).Name, i) Then
                             If xg.gLists.Item(i).Path = "" Then
                                 AddNodeTreeView("root\unknown\" & xg.gLists.Item(i).Name, xg.gLists.Item(i).Name, TView)
                             Else
@@ -134,7 +133,7 @@ Public Class Form1
 
     Private Sub TView_AfterSelect(sender As Object, e As System.Windows.Forms.TreeViewEventArgs) Handles TView.AfterSelect
         Dim crc As New CRC32
-        Dim item As Integer = 0
+        Dim checksum As Integer = 0
         'added because of error when searching and selecting
         'outOfBounds as xg.gLists dimensions have changed (searching)
         Selected = -1
@@ -144,12 +143,12 @@ Public Class Form1
         If e.Node.Tag <> "" Then
             butChangeImage.Enabled = True 'disabled if missing
             Try
-                If System.IO.File.Exists(path2 & e.Node.Tag) Then
+                If System.IO.File.Exists(catalogueFolder & e.Node.Tag) Then
                     ' PBox has WaitOnLoad set, so setting ImageLocation loads the file at once and
                     ' PBox.Image is ready for the dimensions label below.
-                    PBox.ImageLocation = path2 & e.Node.Tag
-                    Dim FS1 As New System.IO.FileStream(path2 & e.Node.Tag, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
-                    item = crc.GetCrc32(FS1)
+                    PBox.ImageLocation = catalogueFolder & e.Node.Tag
+                    Dim FS1 As New System.IO.FileStream(catalogueFolder & e.Node.Tag, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
+                    checksum = crc.GetCrc32(FS1)
                     FS1.Close()
 
                     lblDimentions.Text = "Dimensions: " + CStr(PBox.Image.Height) + " x " + CStr(PBox.Image.Width)
@@ -171,10 +170,10 @@ Public Class Form1
                         ' Shows the stored checksum, then the computed one. When the file is
                         ' missing the computed value stays 0 and shows as "00000000", and no
                         ' Yes/No is added below.
-                        txtcrc.Text = xg.gLists.Item(i).crc32 & " - " & String.Format("{0:X8}", item)
+                        txtcrc.Text = xg.gLists.Item(i).crc32 & " - " & String.Format("{0:X8}", checksum)
 
-                        If System.IO.File.Exists(path2 & e.Node.Tag) Then
-                            If xg.gLists.Item(i).crc32 = String.Format("{0:X8}", item) Then
+                        If System.IO.File.Exists(catalogueFolder & e.Node.Tag) Then
+                            If xg.gLists.Item(i).crc32 = String.Format("{0:X8}", checksum) Then
                                 lblDimentions.Text = lblDimentions.Text & " Original: Yes"
                             Else
                                 lblDimentions.Text = lblDimentions.Text & " Original: No"
@@ -235,7 +234,7 @@ Public Class Form1
         Dim dresult As DialogResult = ODialog.ShowDialog
 
         If dresult = Windows.Forms.DialogResult.OK Then
-            path2 = GetAllButLastNode(ODialog.FileName) & IO.Path.DirectorySeparatorChar
+            catalogueFolder = GetAllButLastNode(ODialog.FileName) & IO.Path.DirectorySeparatorChar
             configF = New ConfigManager(ODialog.FileName)
             configF.Open("graphics")
 
@@ -297,9 +296,9 @@ Public Class Form1
             Try
                 ' Overwrites the selected image file in the catalogue folder with the chosen file.
                 ' AfterSelect enables this button only for image nodes.
-                System.IO.File.Copy(ODialogChange.FileName, path2 & TView.SelectedNode.Tag, True)
+                System.IO.File.Copy(ODialogChange.FileName, catalogueFolder & TView.SelectedNode.Tag, True)
                 Application.DoEvents()
-                PBox.ImageLocation = path2 & TView.SelectedNode.Tag
+                PBox.ImageLocation = catalogueFolder & TView.SelectedNode.Tag
 
                 lblDimentions.Text = "Dimensions: " & CStr(PBox.Image.Height) & " x " & CStr(PBox.Image.Width)
 
@@ -311,7 +310,6 @@ Public Class Form1
     End Sub
 
     Private Sub ButExportTo_Click(sender As System.Object, e As System.EventArgs) Handles ButExportTo.Click
-        Dim temp As New System.Text.StringBuilder
         Dim i, counter As Integer
         counter = 0
 
@@ -324,12 +322,12 @@ Public Class Form1
                 ' Only images whose file exists and whose checksum differs are copied, and files
                 ' of the same name in the target folder are overwritten. A failed copy shows a
                 ' message and the loop goes on, so counter counts only successful copies.
-                If is_imaged_changed(path2 & xg.gLists.Item(i).Name, i) Then
+                If is_imaged_changed(catalogueFolder & xg.gLists.Item(i).Name, i) Then
                     Try
-                        System.IO.File.Copy(path2 & xg.gLists.Item(i).Name, FBrowser.SelectedPath & "\" & xg.gLists.Item(i).Name, True)
+                        System.IO.File.Copy(catalogueFolder & xg.gLists.Item(i).Name, FBrowser.SelectedPath & "\" & xg.gLists.Item(i).Name, True)
                         counter = counter + 1
                     Catch ex As Exception
-                        MessageBox.Show("Error copying image: " & path2 & xg.gLists.Item(i).Name)
+                        MessageBox.Show("Error copying image: " & catalogueFolder & xg.gLists.Item(i).Name)
                     End Try
                 End If
             Next
@@ -356,15 +354,14 @@ Public Class Form1
 
     Private Sub butCRC32_Click(sender As System.Object, e As System.EventArgs)
 
-        Dim temp As New System.Text.StringBuilder
         For i = 0 To xg.gLists.xListCount - 1
             Dim crc As New CRC32
-            Dim item As Integer = 0
+            Dim checksum As Integer = 0
 
-            If System.IO.File.Exists(path2 & xg.gLists.Item(i).Name) Then
-                Dim FS1 As New System.IO.FileStream(path2 & xg.gLists.Item(i).Name, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
-                item = crc.GetCrc32(FS1)
-                xg.gLists.Item(i).crc32 = String.Format("{0:X8}", item)
+            If System.IO.File.Exists(catalogueFolder & xg.gLists.Item(i).Name) Then
+                Dim FS1 As New System.IO.FileStream(catalogueFolder & xg.gLists.Item(i).Name, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
+                checksum = crc.GetCrc32(FS1)
+                xg.gLists.Item(i).crc32 = String.Format("{0:X8}", checksum)
                 FS1.Close()
             End If
         Next
@@ -387,7 +384,7 @@ Public Class Form1
         For i = 0 To TView.SelectedNode.Nodes.Count - 1
             Dim test As TreeNode = TView.SelectedNode.Nodes.Item(i)
             If test.Tag <> "" And Not test.Tag Is Nothing And test.Tag <> "Nothing" Then
-                OneImage = Image.FromFile(path2 & TView.SelectedNode.Nodes.Item(i).Tag)
+                OneImage = Image.FromFile(catalogueFolder & TView.SelectedNode.Nodes.Item(i).Tag)
                 Me.ImageList1.Images.Add(OneImage)
                 OneImage = Nothing
             End If
@@ -572,8 +569,8 @@ Public Class Form1
         Dim i As Int16
 
         i = Line.LastIndexOfAny("\/".ToCharArray)
-        If CInt(i) = -1 Then Return Line
-        Return Line.Substring(0, CInt(i))
+        If i = -1 Then Return Line
+        Return Line.Substring(0, i)
     End Function
 
     ''' <summary>
@@ -584,16 +581,16 @@ Public Class Form1
     Public Function is_imaged_changed(File As String, i As Integer) As Boolean
         Try
             Dim crc As New CRC32
-            Dim item As Integer = 0
+            Dim checksum As Integer = 0
 
             If System.IO.File.Exists(File) Then
                 Dim FS1 As New System.IO.FileStream(File, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
-                item = crc.GetCrc32(FS1)
+                checksum = crc.GetCrc32(FS1)
                 FS1.Close()
 
                 ' Stored checksums must be eight upper-case hex digits to match: 255 formats as
                 ' "000000FF" and -1 as "FFFFFFFF".
-                If Not xg.gLists.Item(i).crc32 = String.Format("{0:X8}", item) Then
+                If Not xg.gLists.Item(i).crc32 = String.Format("{0:X8}", checksum) Then
                     Return True
                 Else
                     Return False
