@@ -34,12 +34,11 @@ Module Module1
         Console.WriteLine("2. Exit: exit")
     End Sub
     Function RemoveQuotes(ByVal text As String) As String
-        Dim temp As String = text
         ' Drops the first and last characters if a quote appears anywhere.
-        If temp.Contains(Chr(34)) Then
-            temp = temp.Substring(1, temp.Length - 2)
+        If text.Contains(Chr(34)) Then
+            text = text.Substring(1, text.Length - 2)
         End If
-        Return temp
+        Return text
     End Function
     Function GetPngHeader(ByVal size As Integer, ByVal format As String) As Byte()
         Dim temp As String = GetAsHex(size)
@@ -179,9 +178,8 @@ Module Module1
     ''' "1A2B3C".
     ''' </summary>
     Function GetOffset(ByVal filepath As String) As String
-        Dim temp1 As String = filepath.Substring(filepath.LastIndexOfAny("\/".ToCharArray) + 1)
-        Dim temp2 As String = temp1.Substring(0, temp1.Length - 4)
-        Return temp2
+        Dim imageName As String = filepath.Substring(filepath.LastIndexOfAny("\/".ToCharArray) + 1)
+        Return imageName.Substring(0, imageName.Length - 4)
     End Function
     Sub DoCommands(ByVal command As String)
         If command = "exit" Then
