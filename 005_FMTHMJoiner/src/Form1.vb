@@ -7,8 +7,7 @@ Public Class Form1
         OpenTheme.InitialDirectory = "C:\"
         OpenTheme.Title = "Select your theme"
         OpenTheme.Filter = "Sony Calvalin Theme File|*.thm"
-        Dim TheOpened As Integer = OpenTheme.ShowDialog()
-        If TheOpened = Windows.Forms.DialogResult.OK Then
+        If OpenTheme.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ThemeSel = True
         End If
         ThemeL.Text = OpenTheme.FileName
@@ -20,8 +19,7 @@ Public Class Form1
         OpenFM.InitialDirectory = "C:\"
         OpenFM.Title = "Select your flash menu"
         OpenFM.Filter = "SWF Menu file|*.swf"
-        Dim TheOpened As Integer = OpenFM.ShowDialog()
-        If TheOpened = Windows.Forms.DialogResult.OK Then
+        If OpenFM.ShowDialog() = Windows.Forms.DialogResult.OK Then
             FMSel = True
         End If
 
