@@ -3,7 +3,7 @@ Partial Public Class Form1
 
 #Region "CDA TEXT COMBO ITEMS"
 #End Region
-    Private Sub CDAOther_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CDAOther.TextChanged
+    Private Sub CDAOther_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CDAOther.TextChanged, RevisionN.TextChanged
         ' Clearing first means the preview stays blank whenever the required fields for the
         ' selected model are not all filled.
         frmPreview.RichTextBox1.Text = ""
@@ -53,24 +53,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CDA2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CDA2.TextChanged
-        frmPreview.RichTextBox1.Text = ""
-        If DB3150models.Contains(ComboBox1.Text) Or DB3210models.Contains(ComboBox1.Text) Then
-            If CDA1.Text <> "" And CDA2.Text <> "" Then
-                frmPreview.RichTextBox1.Text = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" & ControlChars.NewLine & "<customization>" & ControlChars.NewLine & "  <info>" & ControlChars.NewLine & "    <cda-number>" & CDA1.Text & "-" & CDA2.Text & "</cda-number>" & ControlChars.NewLine & "    <created-by>dortanex</created-by>" & ControlChars.NewLine & "  </info>" & ControlChars.NewLine & "</customization>"
-            End If
-            If CDA1.Text <> "" And CDA2.Text <> "" And RevisionN.Text <> "" Then
-                frmPreview.RichTextBox1.Text = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" & ControlChars.NewLine & "<customization>" & ControlChars.NewLine & "  <info>" & ControlChars.NewLine & "    <cda-number>" & CDA1.Text & "-" & CDA2.Text & "</cda-number>" & ControlChars.NewLine & "    <cda-revision>" & Label3.Text & RevisionN.Text & Label9.Text & "</cda-revision>" & ControlChars.NewLine & "    <created-by>dortanex</created-by>" & ControlChars.NewLine & "  </info>" & ControlChars.NewLine & "</customization>"
-            End If
-        Else
-            If CDAOther.Text <> "" Then
-                frmPreview.RichTextBox1.Text = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" & ControlChars.NewLine & "<customization>" & ControlChars.NewLine & "  <info>" & ControlChars.NewLine & "    <cda-number>" & CDAOther.Text & "</cda-number>" & ControlChars.NewLine & "    <created-by>dortanex</created-by>" & ControlChars.NewLine & "  </info>" & ControlChars.NewLine & "</customization>"
-            End If
-            If CDAOther.Text <> "" And RevisionN.Text <> "" Then
-                frmPreview.RichTextBox1.Text = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" & ControlChars.NewLine & "<customization>" & ControlChars.NewLine & "  <info>" & ControlChars.NewLine & "    <cda-number>" & CDAOther.Text & "</cda-number>" & ControlChars.NewLine & "    <cda-revision>" & Label3.Text & RevisionN.Text & Label9.Text & "</cda-revision>" & ControlChars.NewLine & "    <created-by>dortanex</created-by>" & ControlChars.NewLine & "  </info>" & ControlChars.NewLine & "</customization>"
-            End If
-        End If
-    End Sub
-    Private Sub RevisionN_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RevisionN.TextChanged
         frmPreview.RichTextBox1.Text = ""
         If DB3150models.Contains(ComboBox1.Text) Or DB3210models.Contains(ComboBox1.Text) Then
             If CDA1.Text <> "" And CDA2.Text <> "" Then
